@@ -428,5 +428,22 @@ Partial Public Class AR
 
     End Sub
 
+    ''' <summary>
+    ''' Shows the group that akt_g, akt_ug, akt_ug1 and akt_ug2 name, as AR_Activated does, with the
+    ''' tree search switched on for the text in suchtext.
+    ''' </summary>
+    Sub setz_suche()
+        gewerk1.SelectedItem = akt_g
+        gewerk.SelectedIndex = gewerk1.SelectedIndex
+        gruppe1.SelectedItem = akt_ug
+        gruppe.SelectedIndex = gruppe1.SelectedIndex
+        untergruppe1.SelectedItem = akt_ug1
+        untergruppe.SelectedIndex = untergruppe1.SelectedIndex
+        untergruppe3.SelectedItem = akt_ug2
+        untergruppe2.SelectedIndex = untergruppe3.SelectedIndex
+        stat_suche = 1
+        TreeViewEx1.ExpandAll()
+    End Sub
+
 
 End Class
