@@ -3,6 +3,23 @@ Option Compare Text
 Partial Public Class TreeViewEx
     Inherits TreeView
 
+    ''' <summary>
+    ''' Where no custom-draw notification comes (Mono's TreeView sends none), the nodes are drawn
+    ''' by the owner-draw path, which runs the same PaintTreeNode.
+    ''' </summary>
+    Public Sub New()
+        Me.DrawMode = TreeViewDrawMode.OwnerDrawText
+    End Sub
+
+    Protected Overrides Sub OnDrawNode(ByVal e As DrawTreeNodeEventArgs)
+        If TypeOf e.Node Is TreeNodeEx Then
+            PaintTreeNode(CType(e.Node, TreeNodeEx), e.Graphics)
+        Else
+            e.DrawDefault = True
+        End If
+        MyBase.OnDrawNode(e)
+    End Sub
+
     ''' <summary>The width that the text takes when drawn in the font within the given bounds.</summary>
     Private Function MeasureTextWidth(ByVal objGraphics As Graphics, _
                                       ByVal objFont As Font, _

@@ -551,7 +551,7 @@ Partial Module baum
                                     If L_index5(l1, 1) = L_index5(b22, 1) Then
                                         b2 = b2 + 1
 
-                                        If L_index5(l1, 0) = pos_mdb(7) Then
+                                        If L_index5(l1, 0) = strSelected Then
                                             Exit For
                                         End If
 
@@ -578,7 +578,7 @@ Partial Module baum
                                     If L_index4(l1, 1) = L_index4(b33, 1) Then
                                         b3 = b3 + 1
 
-                                        If L_index4(l1, 0) = pos_mdb(7) Then
+                                        If L_index4(l1, 0) = strSelected Then
                                             Exit For
                                         End If
 

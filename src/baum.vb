@@ -465,7 +465,7 @@ Partial Module baum
                             For i = 0 To 9999
                                 If L_index4(i, 1) = L_index4(pos, 1) Then
                                     index4 = index4 + 1
-                                    If L_index4(i, 0) = baum_ds(7) Then
+                                    If L_index4(i, 0) = stufe_auslesen Then
                                         Exit For
                                     End If
                                 End If
@@ -598,7 +598,7 @@ Partial Module baum
                             For i = 0 To 9999
                                 If L_index5(i, 1) = L_index5(pos, 1) Then
                                     index5 = index5 + 1
-                                    If L_index5(i, 0) = baum_ds(7) Then
+                                    If L_index5(i, 0) = stufe_auslesen Then
                                         Exit For
                                     End If
                                 End If
@@ -627,7 +627,7 @@ Partial Module baum
                             For i = 0 To 9999
                                 If L_index4(i, 1) = L_index4(pos, 1) Then
                                     index4 = index4 + 1
-                                    If L_index4(i, 0) = baum_ds(7) Then
+                                    If L_index4(i, 0) = stufe_auslesen Then
                                         Exit For
                                     End If
                                 End If

@@ -48,6 +48,33 @@ Public MustInherit Class Programm
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Picks Gewerk, Gruppe, Untergruppe and 2. Untergruppe in AR as the user does.</summary>
+    Protected Shared Sub GruppeWaehlen(Optional ByVal gewerk As String = "Mauerarbeiten", Optional ByVal gruppe As String = "Mauerwerk", Optional ByVal untergruppe As String = "Wände", Optional ByVal untergruppe2 As String = "Innenwände")
+        Formulare.AR.gewerk.SelectedItem = gewerk
+        Formulare.AR.gruppe.SelectedItem = gruppe
+        Formulare.AR.untergruppe.SelectedItem = untergruppe
+        Formulare.AR.untergruppe2.SelectedItem = untergruppe2
+    End Sub
+
+    ''' <summary>The first node of the tree (depth first) whose text starts with anfang.</summary>
+    Protected Shared Function Knoten(ByVal liste As TreeNodeCollection, ByVal anfang As String) As TreeNode
+        For Each k As TreeNode In liste
+            If k.Text.StartsWith(anfang) Then Return k
+            Dim gefunden = Knoten(k.Nodes, anfang)
+            If gefunden IsNot Nothing Then Return gefunden
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Clicks a node of AR's tree: it is selected and painted.</summary>
+    Protected Shared Sub Waehlen(ByVal anfang As String)
+        Formulare.AR.auf.PerformClick()
+        Dim k = Knoten(Formulare.AR.TreeViewEx1.Nodes, anfang)
+        k.EnsureVisible()
+        Formulare.AR.TreeViewEx1.SelectedNode = k
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>
     ''' Runs aktion and answers the first message or input box it opens, with the button antwort
     ''' and, for an input box, the text eingabe. Returns the box's text, Nothing when none opened.
