@@ -204,6 +204,9 @@ Partial Public Class AR
     End Sub
 
     Private Sub Form1_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
+        ' Mono shrinks a covered MDI child to a small bar, too narrow for the grid's columns: that
+        ' layout is passed over.
+        On Error Resume Next
         resize_form()
     End Sub
 

@@ -48,6 +48,13 @@ Partial Public Class AR
 
         End While
 
+        projektliste_lesen()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the grid with the open project's entries of the chosen Gewerk.
+    ''' </summary>
+    Sub projektliste_lesen()
         ' lesen stays 1 while the grid is rebuilt and is set back to 0 after the last row.
         lesen = 1
         ListAuswahl.Rows.Clear()

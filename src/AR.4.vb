@@ -32,7 +32,8 @@ Partial Public Class AR
             ' The stored soll is the standard value times the quantity. For example, 1.5 in column
             ' 4 and 4 in column 6 give 6, which is written as text.
             Dim m_s = soll * menge
-            If menge = "" Then menge = 0
+            ' Mono hands an edited cell back as a number, which cannot be compared with "".
+            If CStr(menge) = "" Then menge = 0
             best_mdb = New OleDbCommand(sqlstr, pro_mdb)
 
             sqlstr = "update [Projekt Arbeitszeit_Richtwerte] set soll = ? where parid = ?"

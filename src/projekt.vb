@@ -35,6 +35,9 @@ Public Class projekt
         ' Setting index 0 raises gewerk_SelectedIndexChanged, which fills the grid once. The code
         ' below then clears the grid and fills it again, unfiltered.
         gewerk.SelectedIndex = 0
+        ' gewerk_SelectedIndexChanged has set lesen back to 0; the rows added below must not be
+        ' written back.
+        lesen = 1
 
         ListAuswahl.rows.clear()
 
@@ -233,7 +236,8 @@ Public Class projekt
         ' Soll is Std./E (cell 4) times Menge (cell 6). For example, 1.5 hours per unit times 4
         ' units gives 6.
         eee = b * d
-        If d = "" Then
+        ' Mono hands an edited cell back as a number, which cannot be compared with "".
+        If CStr(d) = "" Then
             d = 0
         End If
 

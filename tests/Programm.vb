@@ -75,6 +75,14 @@ Public MustInherit Class Programm
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Types a value into a cell of a grid as the user does, and commits it.</summary>
+    Protected Shared Sub Eintippen(ByVal liste As DataGridView, ByVal zeile As Integer, ByVal spalte As Integer, ByVal wert As String)
+        liste.CurrentCell = liste.Rows(zeile).Cells(spalte)
+        liste.BeginEdit(True)
+        liste.EditingControl.Text = wert
+        liste.EndEdit()
+    End Sub
+
     ''' <summary>
     ''' Runs aktion and answers the first message or input box it opens, with the button antwort
     ''' and, for an input box, the text eingabe. Returns the box's text, Nothing when none opened.
