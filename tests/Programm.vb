@@ -36,8 +36,8 @@ Public MustInherit Class Programm
         Klicken(Formulare.BRARAVO)
     End Sub
 
-    ''' <summary>Clicks a form as the user does (its Click event).</summary>
-    Protected Shared Sub Klicken(ByVal f As Form)
+    ''' <summary>Clicks a control as the user does (its Click event), also where it is hidden.</summary>
+    Protected Shared Sub Klicken(ByVal f As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
     End Sub
 
