@@ -27,6 +27,8 @@ Public MustInherit Class Programm
             File.Copy(datei, IO.Path.Combine(Application.StartupPath, IO.Path.GetFileName(datei)), True)
         Next
         Formulare.AR = Nothing
+        Formulare.K_AR = Nothing
+        Formulare.projekt = Nothing
         Formulare.eingang = Nothing
         Formulare.BRARAVO = Nothing
         akt_g = 0
@@ -66,12 +68,14 @@ Public MustInherit Class Programm
         Return Nothing
     End Function
 
-    ''' <summary>Clicks a node of AR's tree: it is selected and painted.</summary>
-    Protected Shared Sub Waehlen(ByVal anfang As String)
-        Formulare.AR.auf.PerformClick()
-        Dim k = Knoten(Formulare.AR.TreeViewEx1.Nodes, anfang)
+    ''' <summary>Clicks a node of a tree (AR's unless named): it is selected and painted.</summary>
+    Protected Shared Sub Waehlen(ByVal anfang As String, Optional ByVal baum As TreeView = Nothing)
+        baum = If(baum, Formulare.AR.TreeViewEx1)
+        baum.ExpandAll()
+        Dim k = Knoten(baum.Nodes, anfang)
         k.EnsureVisible()
-        Formulare.AR.TreeViewEx1.SelectedNode = k
+        baum.SelectedNode = k
+        baum.Refresh()
         Application.DoEvents()
     End Sub
 
