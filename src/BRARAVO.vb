@@ -241,7 +241,7 @@ Public Class BRARAVO
 
     Private Sub BRARAVOHolzbauLadenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BRARAVOHolzbauLadenToolStripMenuItem.Click
         aktuellemdb = "belladex_Holzbau.mdb"
-        aktbereich = "Holzbaubau"
+        aktbereich = "Holzbau"
         eingang.check_liz()
         eingang.CreateLinkedJetTable()
         Me.Text = "BRARAVO " & aktbereich
