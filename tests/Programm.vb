@@ -11,6 +11,7 @@ Imports BRARAVO
 ''' clicked, so that eingang opens; dialogs that the program opens are answered by Beantworten.
 ''' </summary>
 Public MustInherit Class Programm
+    Implements IDisposable
 
     ''' <summary>The program's forms, as the program reaches them by their class names.</summary>
     Friend Shared ReadOnly Property Formulare As Global.BRARAVO.My.MyProject.MyForms
@@ -26,16 +27,24 @@ Public MustInherit Class Programm
         For Each datei In Directory.GetFiles(IO.Path.Combine(Application.StartupPath, "Vorlage"))
             File.Copy(datei, IO.Path.Combine(Application.StartupPath, IO.Path.GetFileName(datei)), True)
         Next
-        Formulare.AR = Nothing
-        Formulare.K_AR = Nothing
-        Formulare.projekt = Nothing
-        Formulare.eingang = Nothing
-        Formulare.BRARAVO = Nothing
         akt_g = 0
         stat_suche = 0
         Formulare.BRARAVO.Show()
         Formulare.BRARAVO.Timer1.Stop()
         Klicken(Formulare.BRARAVO)
+    End Sub
+
+    ''' <summary>Every form of the program is closed and disposed after each test.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Formulare.PDFAuswahl = Nothing
+        Formulare.dialog1 = Nothing
+        Formulare.Dialog2 = Nothing
+        Formulare.bericht = Nothing
+        Formulare.K_AR = Nothing
+        Formulare.projekt = Nothing
+        Formulare.AR = Nothing
+        Formulare.eingang = Nothing
+        Formulare.BRARAVO = Nothing
     End Sub
 
     ''' <summary>Clicks a control as the user does (its Click event), also where it is hidden.</summary>
@@ -87,28 +96,36 @@ Public MustInherit Class Programm
         liste.EndEdit()
     End Sub
 
+    ''' <summary>Runs aktion and, in the first modal dialog that it opens, imDialog.</summary>
+    Protected Shared Sub ImDialog(ByVal aktion As Action, ByVal imDialog As Action(Of Form))
+        Dim offen = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim uhr As New Timer With {.Interval = 50}
+        AddHandler uhr.Tick, Sub()
+                                 Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) Not offen.Contains(x) AndAlso x.Modal)
+                                 If f IsNot Nothing Then
+                                     uhr.Stop()
+                                     imDialog(f)
+                                 End If
+                             End Sub
+        uhr.Start()
+        aktion()
+        uhr.Stop()
+    End Sub
+
     ''' <summary>
     ''' Runs aktion and answers the first message or input box it opens, with the button antwort
     ''' and, for an input box, the text eingabe. Returns the box's text, Nothing when none opened.
     ''' </summary>
     Protected Shared Function Beantworten(ByVal aktion As Action, Optional ByVal antwort As DialogResult = DialogResult.OK, Optional ByVal eingabe As String = Nothing) As String
         Dim text As String = Nothing
-        Dim offen = Application.OpenForms.Cast(Of Form)().ToList()
-        Dim uhr As New Timer With {.Interval = 50}
-        AddHandler uhr.Tick, Sub()
-                                 For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) Not offen.Contains(x) AndAlso x.Modal).ToList()
-                                     uhr.Stop()
-                                     Dim felder = Alle(f).ToList()
-                                     ' Mono's message box draws its text itself and keeps it in a field of its own.
-                                     Dim eigene = f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.DeclaredOnly)
-                                     text = String.Join(" ", felder.OfType(Of Label)().Select(Function(l) l.Text).Concat(eigene.Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
-                                     If eingabe IsNot Nothing Then felder.OfType(Of TextBox)().First().Text = eingabe
-                                     f.DialogResult = antwort
-                                 Next
-                             End Sub
-        uhr.Start()
-        aktion()
-        uhr.Stop()
+        ImDialog(aktion, Sub(f)
+                             Dim felder = Alle(f).ToList()
+                             ' Mono's message box draws its text itself and keeps it in a field of its own.
+                             Dim eigene = f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.DeclaredOnly)
+                             text = String.Join(" ", felder.OfType(Of Label)().Select(Function(l) l.Text).Concat(eigene.Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
+                             If eingabe IsNot Nothing Then felder.OfType(Of TextBox)().First().Text = eingabe
+                             f.DialogResult = antwort
+                         End Sub)
         Return text
     End Function
 
