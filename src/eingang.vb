@@ -114,8 +114,38 @@ Public Class eingang
         cat.Tables.Append(tbl)
     End Sub
 
-    ''' <summary>The saved query Projektabfrage that the service sheet reads.</summary>
+    ''' <summary>
+    ''' (Re)creates in PROJDATA.mdb the saved query Projektabfrage, from which the service sheet
+    ''' reads a project's head and entries, with the columns of PROJDATADataSet's Projekte; the
+    ''' unit texts come from the current trade's Einheiten, linked for it.
+    ''' </summary>
     Sub CreateProjektabfrage()
+        Dim con As OleDbConnection
+        Dim cmd As OleDbCommand
+        tabelle_verknuepfen(datapath & "\PROJDATA.mdb", "Einheiten", datapath & "\" & aktuellemdb, "Einheiten")
+        con = New OleDbConnection(promdb)
+        con.Open()
+        ' An old query of that name is replaced; there is none the first time.
+        Try
+            cmd = New OleDbCommand("DROP VIEW Projektabfrage", con)
+            cmd.ExecuteNonQuery()
+        Catch
+        End Try
+        sqlstr = "CREATE VIEW Projektabfrage AS SELECT Projekthead.Projektname, Projekthead.Leistungsschein_Nr, " & _
+            "Projekthead.Leistungsvereinbarung, Projekthead.Leistungsv_Datum, Projekthead.Leistungsgruppe, Projekthead.Baustelle, " & _
+            "Projekthead.Interne_Nr, [Projekt Arbeitszeit_Richtwerte].PARID, [Projekt Arbeitszeit_Richtwerte].ARID, " & _
+            "[Projekt Arbeitszeit_Richtwerte].Wert, [Projekt Arbeitszeit_Richtwerte].Menge, [Projekt Arbeitszeit_Richtwerte].Beschreibung, " & _
+            "[Projekt Arbeitszeit_Richtwerte].Projektid, [Projekt Arbeitszeit_Richtwerte].Gewerk, " & _
+            "[Projekt Arbeitszeit_Richtwerte].Einheit AS [Projekt Arbeitszeit_Richtwerte_Einheit], [Projekt Arbeitszeit_Richtwerte].soll, " & _
+            "Einheiten.Einheit AS Einheiten_Einheit, Null AS FNAME " & _
+            "FROM Projekthead INNER JOIN ([Projekt Arbeitszeit_Richtwerte] LEFT JOIN Einheiten ON [Projekt Arbeitszeit_Richtwerte].Einheit = Einheiten.EID) " & _
+            "ON Projekthead.Interne_Nr = [Projekt Arbeitszeit_Richtwerte].Projektid"
+        cmd = New OleDbCommand(sqlstr, con)
+        cmd.ExecuteNonQuery()
+        con.Close()
+        ' pro_mdb is opened anew, so that it sees the link and the query.
+        pro_mdb = New OleDbConnection(promdb)
+        pro_mdb.Open()
     End Sub
 
 End Class
