@@ -98,6 +98,7 @@ Partial Class eingang
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(440, 410)
+        Me.ControlBox = False
         Me.Controls.Add(Me.oeffnen)
         Me.Controls.Add(Me.neu)
         Me.Controls.Add(Me.projektname)

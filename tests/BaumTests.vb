@@ -69,7 +69,8 @@ Public Class BaumTests
         Assert.Equal(1, stat_suche)
         Assert.True(GruenePunkte() > 0)
 
-        Formulare.AR.nsuche.PerformClick()
+        Formulare.AR.suchtext.Text = ""
+        Formulare.AR.suche.PerformClick()
         Assert.Equal(0, stat_suche)
         Assert.Equal(0, GruenePunkte())
     End Sub
