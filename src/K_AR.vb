@@ -1,7 +1,5 @@
 Option Compare Text
 
-Imports System.Data.OleDb
-
 ''' <summary>
 ''' The user's own structure below an external 2. Untergruppe (the one chosen in AR): its tree, and
 ''' entries added below the selected one or removed.

@@ -1,7 +1,5 @@
 Option Compare Text
 
-Imports System.Data.OleDb
-
 ''' <summary>
 ''' Values shared by every form: the open connections, the last command and readers, the current
 ''' trade and project state, and the index lists the tree loaders fill.

@@ -1,7 +1,5 @@
 Option Compare Text
 
-Imports System.Data.OleDb
-
 Partial Module baum
 
     ''' <summary>The visible tree being filled, and the node that the next rows are added under.</summary>

@@ -1,7 +1,5 @@
 Option Compare Text
 
-Imports System.Data.OleDb
-
 ''' <summary>
 ''' The service sheet ("Leistungsschein") of the open project. It stands in for the report
 ''' renderer, which cannot be had here: the plainest form that fills PROJDATADataSet's Projekte

@@ -1,7 +1,5 @@
 Option Compare Text
 
-Imports System.Data.OleDb
-
 ''' <summary>
 ''' The search in the current trade's catalogue: lists the entries whose texts contain the search
 ''' text, and shows the chosen one's group in AR with the matches marked.

@@ -1,7 +1,5 @@
 Option Compare Text
 
-Imports System.Data.OleDb
-
 Public Class eingang
 
     Private Sub eingang_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

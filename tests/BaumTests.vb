@@ -1,6 +1,3 @@
-Imports System.Drawing
-Imports BRARAVO
-
 Public Class BaumTests
     Inherits Programm
 

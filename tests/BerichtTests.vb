@@ -1,5 +1,3 @@
-Imports BRARAVO
-
 Public Class BerichtTests
     Inherits Programm
 

@@ -1,5 +1,3 @@
-Imports BRARAVO
-
 Public Class EigeneStrukturTests
     Inherits Programm
 

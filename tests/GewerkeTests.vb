@@ -1,5 +1,3 @@
-Imports BRARAVO
-
 Public Class GewerkeTests
     Inherits Programm
 

@@ -1,7 +1,3 @@
-Imports Mono.Data.Sqlite
-Imports System.IO
-Imports BRARAVO
-
 
 ' The tests share the program's files and globals: one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -24,8 +20,8 @@ Public MustInherit Class Programm
         For Each con In {con_mdb, pro_mdb, tmp_mdb}
             If con IsNot Nothing Then con.Close()
         Next
-        For Each datei In Directory.GetFiles(IO.Path.Combine(Application.StartupPath, "Vorlage"))
-            File.Copy(datei, IO.Path.Combine(Application.StartupPath, IO.Path.GetFileName(datei)), True)
+        For Each datei In IO.Directory.GetFiles(IO.Path.Combine(Application.StartupPath, "Vorlage"))
+            IO.File.Copy(datei, IO.Path.Combine(Application.StartupPath, IO.Path.GetFileName(datei)), True)
         Next
         akt_g = 0
         stat_suche = 0

@@ -1,5 +1,3 @@
-Imports BRARAVO
-
 Public Class SucheTests
     Inherits Programm
 

@@ -3,9 +3,6 @@
 ' MSysObjects (Type 6) in the catalogue's file; OleDbConnection.Open makes it visible.
 Option Strict On
 
-Imports System.Collections.Generic
-Imports System.Data.OleDb
-
 Namespace Global.ADOX
 
     Public Class Catalog

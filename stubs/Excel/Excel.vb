@@ -3,9 +3,6 @@
 ' opens too: Workbooks.Open reads it, Cells(row, column) reads and writes cells, Save writes it.
 Option Strict On
 
-Imports System.Collections.Generic
-Imports System.IO
-
 Namespace Global.Microsoft.Office.Interop.Excel
 
     Public Class ApplicationClass
@@ -35,7 +32,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
 
         Friend Sub New(ByVal datei As String)
             m_datei = datei.Replace("\"c, "/"c)
-            Dim inhalt = File.ReadAllText(m_datei)
+            Dim inhalt = IO.File.ReadAllText(m_datei)
             m_zeilenende = If(inhalt.Contains(vbCrLf), vbCrLf, vbLf)
             Dim zeilen = inhalt.Split(New String() {m_zeilenende}, StringSplitOptions.None).ToList()
             If zeilen.Count > 0 AndAlso zeilen(zeilen.Count - 1) = "" Then zeilen.RemoveAt(zeilen.Count - 1)
@@ -46,7 +43,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
 
         Public Sub Save()
             Dim zeilen = Sheets.Blatt.Zellen.Select(Function(z) String.Join(ControlChars.Tab, z))
-            File.WriteAllText(m_datei, String.Join(m_zeilenende, zeilen) & m_zeilenende)
+            IO.File.WriteAllText(m_datei, String.Join(m_zeilenende, zeilen) & m_zeilenende)
         End Sub
 
         Public Sub Close()

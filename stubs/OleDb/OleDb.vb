@@ -4,10 +4,6 @@
 ' delete * from, linked tables and saved queries kept in MSysObjects, Yes/No as -1 and 0.
 Option Strict On
 
-Imports System.Collections.Generic
-Imports System.IO
-Imports Mono.Data.Sqlite
-
 Namespace Global.System.Data.OleDb
 
     Public Class OleDbException
@@ -75,10 +71,10 @@ Namespace Global.System.Data.OleDb
         Friend Shared Function DateiSuchen(ByVal verbindung As String) As String
             Dim m = Text.RegularExpressions.Regex.Match(verbindung, "Data Source\s*=\s*'?([^';]*)'?", Text.RegularExpressions.RegexOptions.IgnoreCase)
             Dim datei = m.Groups(1).Value.Replace("\"c, "/"c)
-            If File.Exists(datei) Then Return datei
+            If IO.File.Exists(datei) Then Return datei
             Dim ordner = IO.Path.GetDirectoryName(datei)
-            If Directory.Exists(ordner) Then
-                For Each f In Directory.GetFiles(ordner)
+            If IO.Directory.Exists(ordner) Then
+                For Each f In IO.Directory.GetFiles(ordner)
                     If String.Equals(IO.Path.GetFileName(f), IO.Path.GetFileName(datei), StringComparison.OrdinalIgnoreCase) Then Return f
                 Next
             End If
