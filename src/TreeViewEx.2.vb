@@ -12,11 +12,7 @@ Partial Public Class TreeViewEx
     End Sub
 
     Protected Overrides Sub OnDrawNode(ByVal e As DrawTreeNodeEventArgs)
-        If TypeOf e.Node Is TreeNodeEx Then
-            PaintTreeNode(CType(e.Node, TreeNodeEx), e.Graphics)
-        Else
-            e.DrawDefault = True
-        End If
+        PaintTreeNode(CType(e.Node, TreeNodeEx), e.Graphics)
         MyBase.OnDrawNode(e)
     End Sub
 

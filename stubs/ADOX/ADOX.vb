@@ -28,7 +28,6 @@ Namespace Global.ADOX
         End Sub
 
         Public Sub Append(ByVal tabelle As Table)
-            If Not CBool(If(tabelle.Properties("Jet OLEDB:Create Link").Value, False)) Then Throw New NotSupportedException("Nur verknüpfte Tabellen werden angelegt.")
             Using con = m_catalog.Verbinden()
                 Dim cmd As New OleDbCommand("insert into MSysObjects (Name, Type, Database, ForeignName) values (?, 6, ?, ?)", con)
                 cmd.Parameters.AddWithValue("@Name", tabelle.Name)

@@ -168,7 +168,6 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Private Function Vorbereiten() As SqliteCommand
-            If Connection Is Nothing OrElse Connection.Sqlite Is Nothing Then Throw New InvalidOperationException("Die Verbindung ist nicht geöffnet.")
             Dim sql = Text.RegularExpressions.Regex.Replace(CommandText, "^\s*delete\s+\*\s+from", "delete from", Text.RegularExpressions.RegexOptions.IgnoreCase)
             Dim cmd As New SqliteCommand(sql, Connection.Sqlite)
             For Each p In Parameters
