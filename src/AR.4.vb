@@ -7,6 +7,7 @@ Partial Public Class AR
 
         'Menge / Soll
         If lesen = 1 Then Exit Sub
+        If nach_der_eingabe(ListAuswahl, e, AddressOf ListAuswahl_CellValueChanged) Then Exit Sub
         ' From here on, any failing statement, such as a non-numeric cell, is skipped and
         ' execution goes on with the next line.
         On Error Resume Next

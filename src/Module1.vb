@@ -57,4 +57,21 @@ Module Module1
     Public objForegroundBrush As Brush
     Public objBackgroundBrush As Brush = SystemBrushes.Window
 
+    ''' <summary>
+    ''' Mono's grid raises CellValueChanged while it commits an edit for Enter or Tab, and then
+    ''' moves the current cell within the rows as they were, so a handler that refills the rows
+    ''' must wait: while the cell is still in edit mode, the edited cell is made current again
+    ''' once the grid is done and the handler runs from there; the result tells the handler to
+    ''' return for now.
+    ''' </summary>
+    Function nach_der_eingabe(ByVal liste As DataGridView, ByVal e As DataGridViewCellEventArgs, ByVal handler As DataGridViewCellEventHandler) As Boolean
+        If liste.IsCurrentCellInEditMode Then
+            liste.BeginInvoke(New MethodInvoker(Sub()
+                                                    liste.CurrentCell = liste(e.ColumnIndex, e.RowIndex)
+                                                    handler(liste, e)
+                                                End Sub))
+        End If
+        Return liste.IsCurrentCellInEditMode
+    End Function
+
 End Module

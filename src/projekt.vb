@@ -222,6 +222,7 @@ Public Class projekt
         If lesen = 1 Then
             Return
         End If
+        If nach_der_eingabe(ListAuswahl, e, AddressOf ListAuswahl_CellValueChanged) Then Exit Sub
 
         On Error Resume Next
 

@@ -84,12 +84,13 @@ Public MustInherit Class Programm
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Types a value into a cell of a grid as the user does, and commits it.</summary>
+    ''' <summary>Types a value into a cell of a grid as the user does, and ends it with Enter.</summary>
     Protected Shared Sub Eintippen(ByVal liste As DataGridView, ByVal zeile As Integer, ByVal spalte As Integer, ByVal wert As String)
         liste.CurrentCell = liste.Rows(zeile).Cells(spalte)
         liste.BeginEdit(True)
         liste.EditingControl.Text = wert
-        liste.EndEdit()
+        GetType(DataGridView).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(liste, {Keys.Enter})
+        Application.DoEvents()
     End Sub
 
     ''' <summary>Runs aktion and, in the first modal dialog that it opens, imDialog.</summary>

@@ -66,10 +66,15 @@ Public Class ProjektdatenTests
 
     <Fact>
     Public Sub EineMengeSpeichertMengeUndSoll()
-        Eintippen(Formulare.AR.ListAuswahl, 0, 6, "4")
+        Waehlen("Höhe über")
+        Formulare.AR.übernehmen.PerformClick()
+        Dim liste = Formulare.AR.ListAuswahl
+        Eintippen(liste, 0, 6, "4")
 
         Dim zeile = Abfrage("PROJDATA.mdb", "select menge, soll from [Projekt Arbeitszeit_Richtwerte] where parid = 1").Single()
         Assert.Equal({4.0, 3.2}, {CDbl(zeile(0)), Math.Round(CDbl(zeile(1)), 6)})
+        Assert.Equal({1.0, 3.2}, {CDbl(liste.Rows(0).Cells(0).Value), Math.Round(CDbl(liste.Rows(0).Cells(7).Value), 6)})
+        Assert.Equal(2, liste.Rows.Count)
     End Sub
 
     <Fact>
