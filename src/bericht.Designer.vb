@@ -84,6 +84,7 @@ Partial Class bericht
         Me.STD.DataPropertyName = "Wert"
         Me.STD.HeaderText = "Std./E"
         Me.STD.Name = "STD"
+        Me.STD.DefaultCellStyle.Format = "N2"
         Me.STD.Width = 70
         '
         'Einheit
@@ -98,6 +99,7 @@ Partial Class bericht
         Me.Menge.DataPropertyName = "Menge"
         Me.Menge.HeaderText = "Menge"
         Me.Menge.Name = "Menge"
+        Me.Menge.DefaultCellStyle.Format = "N2"
         Me.Menge.Width = 80
         '
         'Soll
@@ -105,6 +107,7 @@ Partial Class bericht
         Me.Soll.DataPropertyName = "soll"
         Me.Soll.HeaderText = "Soll"
         Me.Soll.Name = "Soll"
+        Me.Soll.DefaultCellStyle.Format = "N2"
         Me.Soll.Width = 80
         '
         'summe
