@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 Partial Public Class AR
     Inherits System.Windows.Forms.Form
 
-    Private Sub AR_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Sub AR_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
         aktformname = "AR"
         aktform = "ar"
         Me.WindowState = FormWindowState.Maximized
@@ -117,6 +117,9 @@ Partial Public Class AR
     ''' this call.
     ''' </summary>
     Sub resize_form()
+        ' Mono shrinks a covered MDI child to a small bar, too narrow for the grid's columns: that
+        ' layout is passed over.
+        On Error Resume Next
         TreeViewEx1.Top = Auswahl.Top + Auswahl.Height + Label6.Height + 10
         ' The tree takes 4.5/6 of the form width. For example, a width of 1200 gives 900.
         TreeViewEx1.Width = Me.Width / 6 * 4.5
@@ -204,9 +207,6 @@ Partial Public Class AR
     End Sub
 
     Private Sub Form1_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
-        ' Mono shrinks a covered MDI child to a small bar, too narrow for the grid's columns: that
-        ' layout is passed over.
-        On Error Resume Next
         resize_form()
     End Sub
 

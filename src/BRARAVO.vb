@@ -114,7 +114,8 @@ Public Class BRARAVO
         lesen = 1
 
         ar.Show()
-
+        ' After eingang is hidden, Mono activates no form: AR, shown already, is brought to the front.
+        ar.Activate()
     End Sub
     Sub goto_arsuche()
 

@@ -6,6 +6,11 @@ Public Class projekt
         aktform = "projekt"
     End Sub
 
+    Private Sub projekt_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' AR, from which this form was opened, is the front form again; Mono raises no Activated for it.
+        AR.AR_Activated(sender, e)
+    End Sub
+
     Private Sub projekt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim a As Object
         Dim b As Object

@@ -33,6 +33,18 @@ Public Class EingangTests
     End Sub
 
     <Fact>
+    Public Sub NachEingangUeberARZeigtProjektOeffnenARGrossUndEinBereichLaedt()
+        ProjektOeffnen()
+        Klicken(Formulare.BRARAVO)
+        Formulare.BRARAVO.BRARAVOFliesenLadenToolStripMenuItem.PerformClick()
+        ProjektOeffnen()
+
+        Assert.Equal(FormWindowState.Maximized, Formulare.AR.WindowState)
+        Assert.Equal("Fliesenarbeiten", Formulare.AR.gewerk.Items(0).ToString())
+        Assert.Equal("ar", aktform)
+    End Sub
+
+    <Fact>
     Public Sub OhneProjektOeffnetNichts()
         Dim meldung = Beantworten(Sub() Formulare.eingang.oeffnen.PerformClick())
 

@@ -108,4 +108,15 @@ Public Class ProjektdatenTests
         Assert.False(Formulare.projekt.Visible)
     End Sub
 
+    <Fact>
+    Public Sub NachDemProjektformularZeigtARDieGruppeDesNeuestenEintrags()
+        Dim ar = Formulare.AR
+        ar.Button1.PerformClick()
+        Formulare.projekt.ende.PerformClick()
+        Assert.Equal({"Betonarbeiten", "Beton", "Ortbeton", "Decken"}, {ar.gewerk.Text, ar.gruppe.Text, ar.untergruppe.Text, ar.untergruppe2.Text})
+
+        Formulare.BRARAVO.FormularschliessenToolStripMenuItem.PerformClick()
+        Assert.True(ar.IsDisposed)
+    End Sub
+
 End Class
