@@ -1,4 +1,4 @@
-Option Compare Text
+﻿Option Compare Text
 
 Partial Public Class AR
     Inherits System.Windows.Forms.Form
@@ -47,6 +47,7 @@ Partial Public Class AR
             gruppe1.Items.Add(rdr_mdb("arid"))
 
         End While
+        rdr_mdb.Close()
 
         projektliste_lesen()
     End Sub
@@ -79,9 +80,11 @@ Partial Public Class AR
             sqlstr = "SELECT * FROM einheiten where eid = " & rdr_mdb("einheit")
             cmd_mdb = New OleDb.OleDbCommand(sqlstr, con_mdb)
             ds_mdb = cmd_mdb.ExecuteReader()
+            einh = Nothing
             If ds_mdb.Read Then
                 einh = ds_mdb("einheit")
             End If
+            ds_mdb.Close()
             Dim np
             Dim gew
             Dim be
@@ -104,6 +107,7 @@ Partial Public Class AR
             un, rdr_mdb("wert"), einh, rdr_mdb("menge"), rdr_mdb("soll"))
 
         End While
+        rdr_mdb.Close()
         ' Every row gets height 50 after loading.
         For i = 0 To ListAuswahl.Rows.Count - 1
 
@@ -146,6 +150,7 @@ Partial Public Class AR
             untergruppe1.Items.Add(rdr_mdb("arid"))
 
         End While
+        rdr_mdb.Close()
 
     End Sub
     Sub select_untergruppe()
@@ -175,6 +180,7 @@ Partial Public Class AR
             untergruppe3.Items.Add(rdr_mdb("arid"))
 
         End While
+        rdr_mdb.Close()
 
 
     End Sub
@@ -301,7 +307,8 @@ no:
         cmd.Parameters.AddWithValue("?", gewerk.Text)
         ' A trailing space is added to the stored description.
         cmd.Parameters.AddWithValue("?", langtext & " ")
-        cmd.ExecuteNonQuery()
+        ' A failed insert ends here, so no existing row is taken for the new one below.
+        If cmd.ExecuteNonQuery() <> 1 Then MsgBox("Dieser Eintrag kann nicht übernommen werden!") : Exit Sub
 
 
         ' The highest parid in the whole table is taken as the row just inserted; this only holds
@@ -356,9 +363,11 @@ no:
             sqlstr = "SELECT * FROM einheiten where eid = " & rdr_mdb("einheit")
             cmd_mdb = New OleDb.OleDbCommand(sqlstr, con_mdb)
             ds_mdb = cmd_mdb.ExecuteReader()
+            eh = Nothing
             If ds_mdb.Read Then
                 eh = ds_mdb("einheit")
             End If
+            ds_mdb.Close()
             Dim np
             Dim gew
             Dim be
@@ -378,6 +387,7 @@ no:
             un, rdr_mdb("wert"), eh, rdr_mdb("menge"), rdr_mdb("soll"))
 
         End While
+        rdr_mdb.Close()
 
         For i = 0 To ListAuswahl.Rows.Count - 1
 

@@ -1,4 +1,4 @@
-Option Compare Text
+﻿Option Compare Text
 Imports System.Data.OleDb
 Partial Public Class AR
     Inherits System.Windows.Forms.Form
@@ -30,11 +30,14 @@ Partial Public Class AR
 
 
             Dim parid = .Cells(0).Value
+            ' Mono hands an edited cell back as a number, which cannot be compared with "". An
+            ' emptied cell counts as 0, before the product is formed.
+            If CStr(menge) = "" Then menge = 0
+            ' Only a number is stored; other input leaves the entry as it was.
+            If Not IsNumeric(menge) Then MsgBox("Der Wert ist nicht zulässig") : GoTo neu_lesen
             ' The stored soll is the standard value times the quantity. For example, 1.5 in column
             ' 4 and 4 in column 6 give 6, which is written as text.
             Dim m_s = soll * menge
-            ' Mono hands an edited cell back as a number, which cannot be compared with "".
-            If CStr(menge) = "" Then menge = 0
             best_mdb = New OleDbCommand(sqlstr, pro_mdb)
 
             sqlstr = "update [Projekt Arbeitszeit_Richtwerte] set soll = ? where parid = ?"
@@ -51,6 +54,7 @@ Partial Public Class AR
             best_mdb.Parameters.AddWithValue("?", parid)
             best_mdb.ExecuteNonQuery()
 
+neu_lesen:
             lesen = 1
 
             ListAuswahl.Rows.Clear()
@@ -68,11 +72,13 @@ Partial Public Class AR
                 cmd_mdb = New OleDbCommand(sqlstr, con_mdb)
                 cmd_mdb.Parameters.AddWithValue("?", rdr_mdb("einheit"))
                 ds_mdb = cmd_mdb.ExecuteReader
-                ' einh is declared outside the loop. If no unit matches, the row keeps the unit of
-                ' the previous row.
+                ' einh is declared outside the loop, so it is emptied for each row: a row whose unit
+                ' has no match shows none.
+                einh = Nothing
                 If ds_mdb.Read Then
                     einh = ds_mdb("einheit")
                 End If
+                ds_mdb.Close()
                 Dim gewerk1 = rdr_mdb("gewerk")
                 besch = rdr_mdb("beschreibung")
                 ' The description is split after its second backslash: "A\B\C" gives "A\B\" for
@@ -92,6 +98,7 @@ Partial Public Class AR
                 ListAuswahl.Rows.Add(rdr_mdb("parid"), gewerk1, besch, wert, rdr_mdb("wert"), einh, rdr_mdb("menge"), rdr_mdb("soll"))
 
             Loop
+            rdr_mdb.Close()
             ' Every reloaded row gets a fixed height of 50.
             For end_bistr = 0 To ListAuswahl.Rows.Count - 1
                 With ListAuswahl.Rows(end_bistr)
@@ -161,8 +168,9 @@ Partial Public Class AR
         Else
             EinDefault = ""
         End If
+        ds_mdb.Close()
         Dim vari As Object = InputBox(EineKlasse, EinTitel, EinDefault)
-        If vari Is "" Then
+        If vari = "" Then
             sqlstr = "select * from arbeitszeit_richtwerte_kunde where  lkz = 0  and arid = ? and  typ = ?"
             kd_mdb = New OleDbCommand(sqlstr, pro_mdb)
             kd_mdb.Parameters.AddWithValue("?", CDbl(arid.Text))
@@ -177,6 +185,7 @@ Partial Public Class AR
                 best_mdb.Parameters.AddWithValue("?", If(aktbereich, ""))
                 best_mdb.ExecuteNonQuery()
             End If
+            ds_mdb.Close()
         Else
             ' Only numeric input is stored. It updates the existing company value or inserts a new
             ' one.
@@ -202,6 +211,7 @@ Partial Public Class AR
                     best_mdb.Parameters.AddWithValue("?", If(aktbereich, ""))
                     best_mdb.ExecuteNonQuery()
                 End If
+                ds_mdb.Close()
 
             Else
                 MsgBox("Der Wert ist nicht zulässig")

@@ -124,7 +124,8 @@ weiter:
             cmd.Parameters.AddWithValue("@gewerk", gewerk.Text)
             ' A trailing space is always appended to the description.
             cmd.Parameters.AddWithValue("@beschreibung", pos & " ")
-            cmd.ExecuteNonQuery()
+            ' A failed insert ends here, so no existing row is taken for the new one below.
+            If cmd.ExecuteNonQuery() <> 1 Then MsgBox("Dieser Eintrag kann nicht übernommen werden!", MsgBoxStyle.OkOnly) : Exit Sub
             ' The row just inserted is taken to be the highest parid in the whole table, so the
             ' insert and this query must stay back to back with no other insert in between.
             sqlstr = "select max(parid) as nr from [Projekt Arbeitszeit_Richtwerte]  "
@@ -296,7 +297,8 @@ weiter1:
             cmd.Parameters.AddWithValue("@arid", arid.Text)
             cmd.Parameters.AddWithValue("@gewerk", gewerk.Text)
             cmd.Parameters.AddWithValue("@beschreibung", pos & " ")
-            cmd.ExecuteNonQuery()
+            ' A failed insert ends here, so no existing row is taken for the new one below.
+            If cmd.ExecuteNonQuery() <> 1 Then MsgBox("Dieser Eintrag kann nicht übernommen werden!", MsgBoxStyle.OkOnly) : Exit Sub
 
             sqlstr = "select max(parid) as nr from [Projekt Arbeitszeit_Richtwerte]  "
             cmd_mdb = New OleDbCommand(sqlstr, pro_mdb)

@@ -37,6 +37,7 @@ Public Class projekt
         While rdr_mdb.Read
             gewerk.Items.Add(rdr_mdb(0))
         End While
+        rdr_mdb.Close()
         ' Setting index 0 raises gewerk_SelectedIndexChanged, which fills the grid once. The code
         ' below then clears the grid and fills it again, unfiltered.
         gewerk.SelectedIndex = 0
@@ -58,16 +59,18 @@ Public Class projekt
         While rdr_mdb.Read
 
             ' Units are read from the database behind con_mdb, while the entries come from
-            ' pro_mdb. If no unit row matches, eh keeps the value from the previous entry.
+            ' pro_mdb. If no unit row matches, the entry shows none.
             sqlstr = "SELECT * FROM einheiten where eid = ?"
             cmd_mdb = New OleDb.OleDbCommand(sqlstr, con_mdb)
             cmd_mdb.Parameters.AddWithValue("?", rdr_mdb("einheit"))
             ds_mdb = cmd_mdb.ExecuteReader
+            eh = Nothing
             If ds_mdb.Read Then
 
                 eh = ds_mdb("einheit")
 
             End If
+            ds_mdb.Close()
 
             c = rdr_mdb("gewerk")
             a = rdr_mdb("beschreibung")
@@ -93,6 +96,7 @@ Public Class projekt
             ListAuswahl.Rows.Add(rdr_mdb("parid"), c, a, part2, rdr_mdb("wert"), eh, rdr_mdb("menge"), rdr_mdb("soll"))
 
         End While
+        rdr_mdb.Close()
 
         ' The total is filtered the same way as the rows, so it matches the entries shown.
         If gewerk.Text = "Alle" Then
@@ -120,6 +124,7 @@ Public Class projekt
             ListAuswahl.Rows.Add("", "", "", "", "", "", "", "")
             ListAuswahl.Rows.Add("", "", "", "", "", "", "Summe ", "")
         End If
+        rdr_mdb.Close()
 
         ' Row heights are set after the grid is filled, because rows added later keep the default
         ' height.
@@ -239,13 +244,16 @@ Public Class projekt
         d = row.Cells(6).Value
         dd = row.Cells(0).Value
 
-        ' Soll is Std./E (cell 4) times Menge (cell 6). For example, 1.5 hours per unit times 4
-        ' units gives 6.
-        eee = b * d
-        ' Mono hands an edited cell back as a number, which cannot be compared with "".
+        ' Mono hands an edited cell back as a number, which cannot be compared with "". An
+        ' emptied cell counts as 0, before the product is formed.
         If CStr(d) = "" Then
             d = 0
         End If
+        ' Only a number is stored; other input leaves the entry as it was.
+        If Not IsNumeric(d) Then MsgBox("Der Wert ist nicht zulässig") : GoTo neu_lesen
+        ' Soll is Std./E (cell 4) times Menge (cell 6). For example, 1.5 hours per unit times 4
+        ' units gives 6.
+        eee = b * d
 
         cm = New OleDb.OleDbCommand(sqlstr, pro_mdb)
         ' Soll and Menge are saved in two separate updates, both keyed by the parid in hidden
@@ -264,6 +272,7 @@ Public Class projekt
 
         ' The grid is reloaded with the current trade filter so the total row shows the new Soll.
         ' lesen stays 1 until the reload is done.
+neu_lesen:
         lesen = 1
 
         ListAuswahl.Rows.Clear()
@@ -291,11 +300,13 @@ Public Class projekt
             cmd_mdb = New OleDb.OleDbCommand(sqlstr, con_mdb)
             cmd_mdb.Parameters.AddWithValue("?", rdr_mdb("einheit"))
             ds_mdb = cmd_mdb.ExecuteReader
+            eh = Nothing
             If ds_mdb.Read Then
 
                 eh = ds_mdb("einheit")
 
             End If
+            ds_mdb.Close()
 
             d = rdr_mdb("gewerk")
             a = rdr_mdb("beschreibung")
@@ -315,6 +326,7 @@ Public Class projekt
 
 
         End While
+        rdr_mdb.Close()
 
         If gewerk.Text = "Alle" Then
             sqlstr = "SELECT sum(soll) as sumsoll FROM [Projekt Arbeitszeit_Richtwerte] where projektid = ?"
@@ -338,6 +350,7 @@ Public Class projekt
             ListAuswahl.Rows.Add("", "", "", "", "", "", "", "")
             ListAuswahl.Rows.Add("", "", "", "", "", "", "Summe ", "")
         End If
+        rdr_mdb.Close()
 
 
         For c = 0 To ListAuswahl.Rows.Count - 1
@@ -386,11 +399,13 @@ Public Class projekt
             cmd_mdb = New OleDb.OleDbCommand(sqlstr, con_mdb)
             cmd_mdb.Parameters.AddWithValue("?", rdr_mdb("einheit"))
             ds_mdb = cmd_mdb.ExecuteReader
+            eh = Nothing
             If ds_mdb.Read Then
 
                 eh = ds_mdb("einheit")
 
             End If
+            ds_mdb.Close()
 
             c = rdr_mdb("gewerk")
             a = rdr_mdb("beschreibung")
@@ -408,6 +423,7 @@ Public Class projekt
 
             ListAuswahl.Rows.Add(rdr_mdb("parid"), c, a, b, rdr_mdb("wert"), eh, rdr_mdb("menge"), rdr_mdb("soll"))
         End While
+        rdr_mdb.Close()
 
         If gewerk.Text = "Alle" Then
             sqlstr = "SELECT sum(soll) as sumsoll FROM [Projekt Arbeitszeit_Richtwerte] where projektid = ?"
@@ -431,6 +447,7 @@ Public Class projekt
             ListAuswahl.Rows.Add("", "", "", "", "", "", "", "")
             ListAuswahl.Rows.Add("", "", "", "", "", "", "Summe ", "")
         End If
+        rdr_mdb.Close()
 
 
         For d = 0 To ListAuswahl.Rows.Count - 1
@@ -457,7 +474,8 @@ Public Class projekt
         c = MsgBox("Möchten Sie diesen Eintrag wirklich löschen?", MsgBoxStyle.YesNo, "Eintrag löschen")
 
         ' The connection is replaced and opened before the answer is checked, so this happens even
-        ' when the user says No.
+        ' when the user says No; the one it replaces is closed.
+        pro_mdb.Close()
         pro_mdb = New OleDb.OleDbConnection(promdb)
         pro_mdb.Open()
 
@@ -502,11 +520,13 @@ Public Class projekt
             cmd_mdb = New OleDb.OleDbCommand(sqlstr, con_mdb)
             cmd_mdb.Parameters.AddWithValue("?", rdr_mdb("einheit"))
             ds_mdb = cmd_mdb.ExecuteReader
+            eh = Nothing
             If ds_mdb.Read Then
 
                 eh = ds_mdb("einheit")
 
             End If
+            ds_mdb.Close()
 
             c = rdr_mdb("gewerk")
             a = rdr_mdb("beschreibung")
@@ -523,6 +543,7 @@ Public Class projekt
             End If
             ListAuswahl.Rows.Add(rdr_mdb("parid"), c, a, b, rdr_mdb("wert"), eh, rdr_mdb("menge"), rdr_mdb("soll"))
         End While
+        rdr_mdb.Close()
 
         If gewerk.Text = "Alle" Then
             sqlstr = "SELECT sum(soll) as sumsoll FROM [Projekt Arbeitszeit_Richtwerte] where projektid = ?"
@@ -546,6 +567,7 @@ Public Class projekt
             ListAuswahl.Rows.Add("", "", "", "", "", "", "", "")
             ListAuswahl.Rows.Add("", "", "", "", "", "", "Summe ", "")
         End If
+        rdr_mdb.Close()
 
         For d = 0 To ListAuswahl.Rows.Count - 1
             Dim row As DataGridViewRow = Me.ListAuswahl.Rows(d)

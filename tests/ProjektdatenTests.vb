@@ -78,6 +78,34 @@ Public Class ProjektdatenTests
     End Sub
 
     <Fact>
+    Public Sub EinTextAlsMengeWirdAbgewiesenUndEineGeleerteZaehltAlsNull()
+        ' Mono's grid refuses such input itself; Windows' hands it on as text, or DBNull when emptied.
+        Dim liste = Formulare.AR.ListAuswahl
+        Dim mengeUndSoll = Function() Abfrage("PROJDATA.mdb", "select menge, soll from [Projekt Arbeitszeit_Richtwerte] where parid = 1").Single().Select(Function(w) CDbl(w)).ToArray()
+        liste.CurrentCell = liste.Rows(0).Cells(6)
+        Dim meldung = Beantworten(Sub() liste.CurrentCell.Value = "viel")
+        Assert.Contains("nicht zulässig", meldung)
+        Assert.Equal({10.0, 8.0}, mengeUndSoll())
+
+        liste.CurrentCell = liste.Rows(0).Cells(6)
+        liste.CurrentCell.Value = DBNull.Value
+        Assert.Equal({0.0, 0.0}, mengeUndSoll())
+    End Sub
+
+    <Fact>
+    Public Sub SchlaegtDasEinfuegenFehlBleibenDieEintraegeUnveraendert()
+        Abfrage("PROJDATA.mdb", "create trigger voll before insert on [Projekt Arbeitszeit_Richtwerte] begin select raise(abort, 'Datenträger voll'); end")
+        Dim eintraege = Function() Abfrage("PROJDATA.mdb", "select parid, einheit, wert from [Projekt Arbeitszeit_Richtwerte] order by parid")
+        Dim vorher = eintraege()
+        Waehlen("Höhe über")
+        Assert.Contains("kann nicht übernommen werden", Beantworten(Sub() Formulare.AR.übernehmen.PerformClick()))
+
+        Beantworten(Sub() Formulare.AR.wert.PerformClick(), eingabe:="2.5")
+        Assert.Contains("kann nicht übernommen werden", Beantworten(Sub() Formulare.AR.Button3.PerformClick()))
+        Assert.Equal(vorher, eintraege())
+    End Sub
+
+    <Fact>
     Public Sub LoeschenEntferntDieZeileNachRueckfrage()
         Dim liste = Formulare.AR.ListAuswahl
         liste.CurrentCell = liste.Rows(0).Cells(2)
@@ -103,6 +131,9 @@ Public Class ProjektdatenTests
 
         Eintippen(liste, 0, 6, "10")
         Assert.Equal({"Betonarbeiten|10|6", "||", "|Summe |6"}, zeilen())
+        liste.CurrentCell = liste.Rows(0).Cells(6)
+        liste.CurrentCell.Value = DBNull.Value
+        Assert.Equal({"Betonarbeiten|0|0", "||", "|Summe |0"}, zeilen())
 
         Formulare.BRARAVO.FormularschliessenToolStripMenuItem.PerformClick()
         Assert.False(Formulare.projekt.Visible)

@@ -218,7 +218,9 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
 
+        ''' <summary>As with Jet, a closed reader reads no more.</summary>
         Public Sub Close()
+            Zeilen = Nothing
         End Sub
     End Class
 
