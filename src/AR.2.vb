@@ -48,11 +48,13 @@ Partial Public Class AR
         cmd_mdb = New OleDbCommand(sqlstr, con_mdb)
         cmd_mdb.Parameters.AddWithValue("@arid", gruppe1.Text)
         rdr_mdb = cmd_mdb.ExecuteReader
-        If rdr_mdb.Read = True Then
-            Button5.Enabled = True
-        Else
+        ' A failing read resumes in the first branch, which keeps the button off.
+        If rdr_mdb.Read = False Then
             Button5.Enabled = False
+        Else
+            Button5.Enabled = True
         End If
+        rdr_mdb.Close()
 
     End Sub
 
@@ -85,11 +87,13 @@ Partial Public Class AR
         cmd_mdb = New OleDbCommand(sqlstr, con_mdb)
         cmd_mdb.Parameters.AddWithValue("@gewerkid", gewerk1.Text)
         rdr_mdb = cmd_mdb.ExecuteReader
-        If rdr_mdb.Read = True Then
-            Button4.Enabled = True
-        Else
+        ' A failing read resumes in the first branch, which keeps the button off.
+        If rdr_mdb.Read = False Then
             Button4.Enabled = False
+        Else
+            Button4.Enabled = True
         End If
+        rdr_mdb.Close()
 
     End Sub
 
@@ -103,11 +107,13 @@ Partial Public Class AR
         cmd_mdb = New OleDbCommand(sqlstr, con_mdb)
         cmd_mdb.Parameters.AddWithValue("@arid", untergruppe1.Text)
         rdr_mdb = cmd_mdb.ExecuteReader
-        If rdr_mdb.Read = True Then
-            Button6.Enabled = True
-        Else
+        ' A failing read resumes in the first branch, which keeps the button off.
+        If rdr_mdb.Read = False Then
             Button6.Enabled = False
+        Else
+            Button6.Enabled = True
         End If
+        rdr_mdb.Close()
 
     End Sub
 
@@ -346,6 +352,7 @@ Partial Public Class AR
                 s = Replace(ds_mdb.Item("beschreibung"), "<b>", "", 1, -1, CompareMethod.Text)
                 s = Replace(s, "</b>", "", 1, -1, CompareMethod.Text)
             End If
+            Beschreibung.Text = s
             kpdf.Enabled = False
             ' From here to the end of the method, errors are passed over, including in later loop
             ' passes.
@@ -354,11 +361,13 @@ Partial Public Class AR
             cmd_mdb = New OleDbCommand(sqlstr, con_mdb)
             cmd_mdb.Parameters.AddWithValue("@arid", arid.Text)
             rdr_mdb = cmd_mdb.ExecuteReader
-            If rdr_mdb.Read = True Then
-                kpdf.Enabled = True
-            Else
+            ' A failing read resumes in the first branch, which keeps the button off.
+            If rdr_mdb.Read = False Then
                 kpdf.Enabled = False
+            Else
+                kpdf.Enabled = True
             End If
+            rdr_mdb.Close()
 
         End While
         ds_mdb.Close()

@@ -254,7 +254,7 @@ Partial Public Class TreeViewEx
         End If
 
         'paint node text
-        If objTreeNodeEx.BoldTextInitialPosition >= 0 Then
+        If objTreeNodeEx.BoldTextInitialPosition >= 0 And objTreeNodeEx.BoldTextLength > 0 Then
 
             'paint all three text parts
             If strLeftRegularText <> "" Then
@@ -340,10 +340,11 @@ Partial Public Class TreeViewEx
     Protected Overrides Sub WndProc(ByRef m As Message)
         Dim blnMessageHandled As Boolean = False
 
-        ' Only messages with this number whose WParam is this control's own handle are answered
-        ' here. They skip the base class, so the value from HandleNotify is the final result.
+        ' Only custom-draw notifications (code -12) with this number whose WParam is this control's
+        ' own handle are answered here. They skip the base class, so the value from HandleNotify is
+        ' the final result; every other notification goes on to the base class.
         If m.Msg = 8270 Then
-            If m.WParam.Equals(Me.Handle) Then
+            If m.WParam.Equals(Me.Handle) AndAlso CType(m.GetLParam(GetType(NMHDR)), NMHDR).code = -12 Then
                 Dim intResult As Integer = HandleNotify(m)
                 m.Result = New IntPtr(intResult)
                 blnMessageHandled = True

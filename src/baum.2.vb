@@ -12,8 +12,8 @@ Partial Module baum
         K_AR.Cursor = Cursors.WaitCursor
 
         aend_typ = "A"
-        ' From here on a failing statement is skipped and the next one runs. A failing node lookup
-        ' leaves objRootTreeNodeEx on its previous node, and the load carries on.
+        ' From here on a failing statement is skipped and the next one runs, and the load carries
+        ' on. A row whose parent is not found is passed over through weiter.
         On Error Resume Next
         Dim strSelected As Object
         m_ctlTreeViewEx = K_AR.TreeViewEx1
@@ -51,6 +51,7 @@ Partial Module baum
 
         cmd_tmp = New OleDbCommand(sqlstr, pro_mdb)
         cmd_tmp.ExecuteNonQuery()
+        pro_mdb.Close()
         pro_mdb = New OleDbConnection(promdb)
         pro_mdb.Open()
         Dim pos As Integer
@@ -66,15 +67,17 @@ Partial Module baum
         cmd_mdb.Parameters.AddWithValue("@typ", aktbereich & "")
 
         baum_mdb = cmd_mdb.ExecuteReader
-        ' Only the first matching row is used. With none, the tree is made visible and the method
-        ' ends before either tree is filled.
-        If baum_mdb.Read Then
-            erstell_kbaum(baum_mdb(0))
-        Else
+        ' Only the first matching row is used. With none, or when the query fails (which resumes
+        ' in the first branch), the tree is made visible and the method ends before either tree
+        ' is filled.
+        If baum_mdb.Read = False Then
             K_AR.TreeViewEx1.Visible = True
             K_AR.Cursor = Cursors.Default
             Exit Sub
+        Else
+            erstell_kbaum(baum_mdb(0))
         End If
+        baum_mdb.Close()
 
 
         ' Columns are read by position from select * over the join, so the column order of
@@ -145,6 +148,9 @@ Partial Module baum
                                     End If
 
                                 Next
+                                If l1 = 10000 Then
+                                    GoTo weiter
+                                End If
                                 ' The parent's position in L_index1 is used directly as the child
                                 ' index under the root, so the root's children must be exactly the
                                 ' recorded level-1 rows, in that order.
@@ -196,6 +202,9 @@ Partial Module baum
                                     End If
 
                                 Next
+                                If l1 = 10000 Then
+                                    GoTo weiter
+                                End If
                                 L_index3(tr3, 0) = pos_mdb(0)
                                 L_index3(tr3, 1) = pos_mdb(7)
                                 tr3 = tr3 + 1
@@ -753,6 +762,7 @@ Partial Module baum
 
                             AddNodeToTreeView(objRootTreeNodeEx.Nodes, ln & ln2 & " " & pos_mdb(17), oldgruppe, len_, 0)
                         End If
+                        ds_mdb.Close()
 
 
                         AddNodeToTreeView(objRootTreeNodeEx_a.Nodes, pos_mdb(0), -1, 0, 0)
@@ -810,6 +820,7 @@ Partial Module baum
                             AddNodeToTreeView(objRootTreeNodeEx.Nodes, ln & ln2 & " " & pos_mdb(17), oldgruppe, len_, 1)
 
                         End If
+                        ds_mdb.Close()
 
                         AddNodeToTreeView(objRootTreeNodeEx_a.Nodes, pos_mdb(0), -1, 0, 0)
 

@@ -39,8 +39,8 @@ Partial Module baum
 
         AR.Cursor = Cursors.WaitCursor
         aend_typ = "A"
-        ' From here on a statement that throws is skipped and the next statement runs, so a failed
-        ' query or node lookup does not stop the load.
+        ' From here on a statement that throws is skipped and the next statement runs. A failed
+        ' first query ends the load below; a row whose parent is not found is passed over.
         On Error Resume Next
         m_ctlTreeViewEx = AR.TreeViewEx1
         objForegroundBrush = System.Drawing.Brushes.Black
@@ -68,6 +68,7 @@ Partial Module baum
         sqlstr = "update arbeitszeit_richtwerte set wert = null where wert = 0"
         rec = New System.Data.OleDb.OleDbCommand(sqlstr, pro_mdb)
         rec.ExecuteNonQuery()
+        pro_mdb.Close()
         pro_mdb = New System.Data.OleDb.OleDbConnection(promdb)
         Call pro_mdb.Open()
 
@@ -82,15 +83,17 @@ Partial Module baum
         baum_mdb = cmd_mdb.ExecuteReader
 
         ' Only column 0 of the first matching record is passed on. The join below reads TMP_BAUM.
-        If baum_mdb.Read = True Then
-            Call erstell_kbaum(baum_mdb.Item(0))
-
-        Else
-            ' With no matching record nothing is added to either tree.
+        If baum_mdb.Read = False Then
+            ' With no matching record, or a failed query (an empty trade or subgroup field among
+            ' them), which resumes here, nothing is added to either tree.
             AR.TreeViewEx1.Visible = True
             AR.Cursor = Cursors.Default
             Exit Sub
+        Else
+            Call erstell_kbaum(baum_mdb.Item(0))
+
         End If
+        baum_mdb.Close()
         ' A row can only be placed once its parent has been read and recorded. The order by
         ' TMP_BAUM.RF and pos must therefore bring parents before their children.
         sqlstr = "select *  FROM TMP_BAUM INNER JOIN (arbeitszeit_richtwerte1 LEFT JOIN Einheiten ON arbeitszeit_richtwerte1.Einheit = Einheiten.EID) ON TMP_BAUM.ID_ALT = arbeitszeit_richtwerte1.ARID where lkz = 0 ORDER BY TMP_BAUM.RF, arbeitszeit_richtwerte1.pos"
@@ -137,6 +140,7 @@ Partial Module baum
 
                                 End If
                             Next
+                            If j = 10000 Then GoTo Weiter
                             ' Level-1 nodes are added under the root in the order they are stored
                             ' in L_index1, so the row found is also the child index.
                             objRootTreeNodeEx = m_ctlTreeViewEx.Nodes(0).Nodes.Item(j)
@@ -176,6 +180,7 @@ Partial Module baum
                                     Exit For
                                 End If
                             Next
+                            If j = 10000 Then GoTo Weiter
                             L_index3(huz_pos, 0) = li.Item(0) 'ARID
                             L_index3(huz_pos, 1) = li.Item(7) 'RefARID
                             huz_pos = huz_pos + 1
@@ -540,6 +545,7 @@ Partial Module baum
                         AddNodeToTreeView(objRootTreeNodeEx.Nodes, test & VK & " " & li.Item(17), maxwidth1, maxwidth, Nothing)
 
                     End If
+                    DS_mdb.Close()
 
                     ' This adds the matching hidden node with the ARID under the node at the same
                     ' path.
@@ -584,6 +590,7 @@ Partial Module baum
                         AddNodeToTreeView(objRootTreeNodeEx.Nodes, test & VK & " " & li.Item(17), maxwidth1, maxwidth, 1)
 
                     End If
+                    DS_mdb.Close()
                     AddNodeToTreeView(x.Nodes, li.Item(0), -1, 0, Nothing)
 
                     ' The record is made only after the node is added, so the row index matches

@@ -78,9 +78,11 @@ Partial Module baum
 
         ' Nothing is loaded without a work group, but the update above has already run.
         If AR.untergruppe3.Text = "" Then
+            AR.Cursor = Cursors.Default
             Exit Sub
         End If
 
+        con_mdb.Close()
         con_mdb = New OleDb.OleDbConnection(datamdb)
         con_mdb.Open()
 
@@ -91,14 +93,16 @@ Partial Module baum
         baum_mdb = cmd_mdb.ExecuteReader()
 
         ' Only the first row of the group is used, and its first column goes to erstell_baum. With
-        ' no row, the tree is shown as it is and the build ends.
-        If baum_mdb.Read = True Then
-            erstell_baum(baum_mdb(0))
-        Else
+        ' no row, or when the query fails (which resumes in the first branch), the tree is shown
+        ' as it is and the build ends.
+        If baum_mdb.Read = False Then
             AR.TreeViewEx1.Visible = True
             AR.Cursor = Cursors.Default
             Exit Sub
+        Else
+            erstell_baum(baum_mdb(0))
         End If
+        baum_mdb.Close()
 
         ' The loop finds a row's parent only among rows it has already handled, so this order must
         ' bring every parent before its children; a child read before its parent gets no node.
@@ -171,6 +175,10 @@ Partial Module baum
                                 End If
                             Next
 
+                            If i = 10000 Then
+                                GoTo weiter
+                            End If
+
                             ' The slot i in L_index1 equals the child index under the root,
                             ' because level-1 rows are recorded in the same order they are added
                             ' to the root.
@@ -227,6 +235,10 @@ Partial Module baum
                                     Exit For
                                 End If
                             Next
+
+                            If i = 10000 Then
+                                GoTo weiter
+                            End If
 
                             L_index3(m_unindex, 0) = baum_ds(0) 'arid-wert
                             L_index3(m_unindex, 1) = baum_ds(7) 'vorgänger-arid
@@ -812,6 +824,7 @@ Partial Module baum
 
                         AddNodeToTreeView(objRootTreeNodeEx.Nodes, vtext & such_textz1 & " " & baum_ds(15), s2, s3, 0)
                     End If
+                    ds_mdb.Close()
 
                     ' The id tree gets the row id at the same position as the text node, keeping
                     ' both trees aligned.
@@ -877,6 +890,7 @@ Partial Module baum
 
                         AddNodeToTreeView(objRootTreeNodeEx.Nodes, text & such_textz1 & " " & baum_ds(15), s2, s3, 1)
                     End If
+                    ds_mdb.Close()
 
                     ' die kleine Ausnahme
 

@@ -44,6 +44,66 @@ Public Class BaumTests
         Assert.True(Formulare.AR.kpdf.Enabled)
     End Sub
 
+    <Fact>
+    Public Sub OhneSeinenVorgaengerBleibtEinEintragWeg()
+        Abfrage("BELLADEX_Hochbau.mdb", "update arbeitszeit_richtwerte set lkz = 1 where arid = 111")
+        GruppeWaehlen("Betonarbeiten", "Beton", "Ortbeton", "Decken")
+        GruppeWaehlen()
+
+        Dim baum = Formulare.AR.TreeViewEx1
+        Assert.Equal({"Wanddicke 11", "Wanddicke 17"}, Texte(Knoten(baum.Nodes, "Mauerwerk aus Kalksandstein")))
+        Assert.Null(Knoten(baum.Nodes, "Wanddicke 24"))
+    End Sub
+
+    <Fact>
+    Public Sub EinFetterAnfangOhneEndeWirdGezeichnet()
+        Abfrage("BELLADEX_Hochbau.mdb", "update arbeitszeit_richtwerte set beschreibung = 'Steinformat <b>3DF' where arid = 141")
+        GruppeWaehlen("Betonarbeiten", "Beton", "Ortbeton", "Decken")
+        GruppeWaehlen()
+        Dim baum = Formulare.AR.TreeViewEx1
+        baum.ExpandAll()
+        Dim k = Knoten(baum.Nodes, "Steinformat 3DF")
+        k.EnsureVisible()
+        baum.Refresh()
+
+        Using bild As New Bitmap(baum.Width, baum.Height)
+            baum.DrawToBitmap(bild, New Rectangle(0, 0, baum.Width, baum.Height))
+            Dim schrift = 0
+            For x = k.Bounds.Left To k.Bounds.Right - 1
+                For y = k.Bounds.Top To k.Bounds.Bottom - 1
+                    If bild.GetPixel(x, y).GetBrightness() < 0.5 Then schrift += 1
+                Next
+            Next
+            Assert.True(schrift > 0)
+        End Using
+    End Sub
+
+    Private Class Baum
+        Inherits TreeViewEx
+        Public Weitergereicht As Boolean
+        Public Sub Senden(ByVal m As Message)
+            WndProc(m)
+        End Sub
+        Protected Overrides Sub DefWndProc(ByRef m As Message)
+            If m.Msg = 8270 Then Weitergereicht = True
+            MyBase.DefWndProc(m)
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub EineAndereMeldungAlsCustomDrawGehtAnDenTreeView()
+        Using baum As New Baum
+            ' The header of a reflected WM_NOTIFY: hwndFrom, idFrom and the code TVN_SELCHANGED.
+            Dim kopf = Runtime.InteropServices.Marshal.AllocHGlobal(IntPtr.Size * 3)
+            Runtime.InteropServices.Marshal.WriteIntPtr(kopf, baum.Handle)
+            Runtime.InteropServices.Marshal.WriteIntPtr(kopf, IntPtr.Size, baum.Handle)
+            Runtime.InteropServices.Marshal.WriteInt32(kopf, IntPtr.Size * 2, -451)
+            baum.Senden(Message.Create(baum.Handle, 8270, baum.Handle, kopf))
+            Runtime.InteropServices.Marshal.FreeHGlobal(kopf)
+            Assert.True(baum.Weitergereicht)
+        End Using
+    End Sub
+
     Private Shared Function GruenePunkte() As Integer
         Dim baum = Formulare.AR.TreeViewEx1
         Using bild As New Bitmap(baum.Width, baum.Height)

@@ -49,6 +49,29 @@ Public Class EigeneStrukturTests
     End Sub
 
     <Fact>
+    Public Sub EinEintragOhneSeinenVorgaengerBleibtWeg()
+        Formulare.AR.Button8.PerformClick()
+        Hinzufuegen("Sonderleistungen", "Mauerwerk ausbessern", "2")
+        Hinzufuegen("Mauerwerk ausbessern", "Fugen erneuern", "0.5")
+        Hinzufuegen("Sonderleistungen", "Steine ersetzen", "1.5")
+        Abfrage("PROJDATA.mdb", "update arbeitszeit_richtwerte set lkz = 1 where beschreibung = 'Mauerwerk ausbessern'")
+        Formulare.K_AR.ende.PerformClick()
+
+        Assert.NotNull(Knoten(Formulare.AR.TreeViewEx1.Nodes, "Steine ersetzen"))
+        Assert.Null(Knoten(Formulare.AR.TreeViewEx1.Nodes, "Fugen erneuern"))
+    End Sub
+
+    <Fact>
+    Public Sub OhneLesbaresExternBleibtDieEigeneStrukturAus()
+        Abfrage("BELLADEX_Hochbau.mdb", "update arbeitszeit_richtwerte set extern = null where arid = 102")
+        GruppeWaehlen()
+
+        Assert.False(Formulare.AR.Button8.Enabled)
+        Assert.True(Formulare.AR.übernehmen.Enabled)
+        Assert.NotNull(Knoten(Formulare.AR.TreeViewEx1.Nodes, "Steinformat 2DF"))
+    End Sub
+
+    <Fact>
     Public Sub ARZeigtDieEigeneStrukturUndUebernimmtMitTypE()
         Formulare.AR.Button8.PerformClick()
         Hinzufuegen("Sonderleistungen", "Mauerwerk ausbessern", "2")
