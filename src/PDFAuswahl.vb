@@ -32,6 +32,7 @@ Public Class PDFAuswahl
             pfad = rdr_mdb.Item("pfad")
             pfad = Mid(pfad, 1, Len(pfad) - 1)
             moeglpos = InStr(pfad, "\", vbTextCompare)
+            rueckpos = moeglpos
             Do While moeglpos > 0
                 moeglpos = InStr(moeglpos + 1, pfad, "\", vbTextCompare)
                 If moeglpos > 0 Then
@@ -41,10 +42,12 @@ Public Class PDFAuswahl
             pfad = rdr_mdb.Item("pfad")
             Call Process.Start(path & Mid(pfad, rueckpos) & Trim(name))
         End If
+        rdr_mdb.Close()
     End Sub
 
     Private Sub PDF_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PDF.SelectedIndexChanged
-
+        ' The keys move the selection too, not only a click.
+        PDF1.SelectedIndex = PDF.SelectedIndex
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -61,6 +64,7 @@ Public Class PDFAuswahl
             pfad = rdr_mdb.Item("pfad")
             pfad = Mid(pfad, 1, Len(pfad) - 1)
             moeglpos = InStr(pfad, "\", vbTextCompare)
+            rueckpos = moeglpos
             Do While moeglpos > 0
                 moeglpos = InStr(moeglpos + 1, pfad, "\", vbTextCompare)
                 If moeglpos > 0 Then
@@ -70,5 +74,6 @@ Public Class PDFAuswahl
             pfad = rdr_mdb.Item("pfad")
             Call Process.Start(path & Mid(pfad, rueckpos) & Trim(name))
         End If
+        rdr_mdb.Close()
     End Sub
 End Class

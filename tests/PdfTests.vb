@@ -23,6 +23,20 @@ Public Class PdfTests
     End Sub
 
     <Fact>
+    Public Sub OhneLesbarePdfTabellenBleibenDieKnoepfeAus()
+        Abfrage("BELLADEX_Hochbau.mdb", "drop table PDF_zu_ar")
+        Abfrage("BELLADEX_Hochbau.mdb", "drop table PDF_zu_GEWERK")
+        GruppeWaehlen("Betonarbeiten", "Beton", "Ortbeton", "Decken")
+        Waehlen("Deckenplatte C25")
+
+        Assert.False(Formulare.AR.Button4.Enabled)
+        Assert.False(Formulare.AR.Button5.Enabled)
+        Assert.False(Formulare.AR.Button6.Enabled)
+        Assert.False(Formulare.AR.Button7.Enabled)
+        Assert.False(Formulare.AR.kpdf.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub OhnePdfsBleibenDieKnoepfeAus()
         Waehlen("Steinformat 3DF")
         Assert.False(Formulare.AR.kpdf.Enabled)
@@ -45,11 +59,19 @@ Public Class PdfTests
         Environment.SetEnvironmentVariable("PATH", ordner & ":" & Environment.GetEnvironmentVariable("PATH"))
 
         Beantworten(Sub() Formulare.AR.Button7.PerformClick(), DialogResult.Cancel)
-        Formulare.PDFAuswahl.PDF1.SelectedIndex = 0
+        ' Chosen with the keys, so without a click in the list.
+        Formulare.PDFAuswahl.PDF.SelectedIndex = 0
         Klicken(Formulare.PDFAuswahl.Button1)
         Threading.Thread.Sleep(500)
+        Dim erwartet = IO.Path.Combine(Application.StartupPath, "PDF", "Vorbemerkungen Innenwaende.pdf")
+        Assert.Equal(erwartet, IO.File.ReadAllText(IO.Path.Combine(ordner, "geoeffnet")).Trim())
 
-        Assert.Equal(IO.Path.Combine(Application.StartupPath, "PDF", "Vorbemerkungen Innenwaende.pdf"), IO.File.ReadAllText(IO.Path.Combine(ordner, "geoeffnet")).Trim())
+        ' A folder right below the drive, and a double-click in the list.
+        IO.File.Delete(IO.Path.Combine(ordner, "geoeffnet"))
+        Abfrage("BELLADEX_Hochbau.mdb", "update PDF_zu_ar set pfad = 'C:\PDF\' where pdfid = 4")
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Formulare.PDFAuswahl.PDF, {EventArgs.Empty})
+        Threading.Thread.Sleep(500)
+        Assert.Equal(erwartet, IO.File.ReadAllText(IO.Path.Combine(ordner, "geoeffnet")).Trim())
     End Sub
 
 End Class
