@@ -91,7 +91,7 @@ Public Class BRARAVO
         ' Windows redirects this program's writes under Program Files into the user's
         ' VirtualStore. Copies left there would hide the installed files, so both the x86 and the
         ' plain path are cleared.
-        directorypath = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\VirtualStore\program files(x86)\braravo"
+        directorypath = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\VirtualStore\program files (x86)\braravo"
         My.Computer.FileSystem.DeleteDirectory( _
    directorypath, _
     FileIO.DeleteDirectoryOption.DeleteAllContents)

@@ -86,6 +86,7 @@ Public Class Dialog2
             countDB = rdr_mdb(0)
 
         End If
+        rdr_mdb.Close()
 
         ' A count of zero becomes 1 so that Maximum stays at or above Minimum and setting Value to
         ' 1 below cannot fall outside the range.
@@ -119,17 +120,21 @@ Public Class Dialog2
                 ' The unit for column 16 is copied from column 14 of the same row.
                 wbk.Sheets(1).Cells(xrdr_mdb("rf"), 16) = wbk.Sheets(1).Cells(xrdr_mdb("rf"), 14).value
             End If
+            xrdr_mdb.Close()
             status.PerformStep()
 
         End While
+        rdr_mdb.Close()
 
         wbk.Save()
         wbk.Close()
+        NAR(wbk)
         wbk = Nothing
 
         app.Application.Quit()
         app.Quit()
 
+        NAR(app)
         app = Nothing
 
         MsgBox("Die Datei " & xlsDatei & " wurde erstellt")

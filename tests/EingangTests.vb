@@ -45,6 +45,17 @@ Public Class EingangTests
     End Sub
 
     <Fact>
+    Public Sub DerStartRaeumtAlteKopienImVirtualStoreAuf()
+        Dim ordner = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "VirtualStore", "program files (x86)", "braravo")
+        IO.Directory.CreateDirectory(ordner)
+        IO.File.WriteAllText(IO.Path.Combine(ordner, "PROJDATA.mdb"), "")
+        GetType(Form).GetMethod("OnLoad", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Formulare.BRARAVO, {EventArgs.Empty})
+        Formulare.BRARAVO.Timer1.Stop()
+
+        Assert.False(IO.Directory.Exists(ordner))
+    End Sub
+
+    <Fact>
     Public Sub OhneProjektOeffnetNichts()
         Dim meldung = Beantworten(Sub() Formulare.eingang.oeffnen.PerformClick())
 
