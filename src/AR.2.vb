@@ -233,6 +233,9 @@ Partial Public Class AR
     Sub suche_index()
         Dim t As String
         Dim pos As Object
+        ' A path left from an earlier tree may not exist in this one: its lookup is passed over,
+        ' and the repaint of the selected node sets the path anew.
+        On Error Resume Next
         L1 = -1
         L2 = -1
         L3 = -1

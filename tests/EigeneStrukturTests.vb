@@ -62,6 +62,19 @@ Public Class EigeneStrukturTests
     End Sub
 
     <Fact>
+    Public Sub EinKlickNachEinemEintragDesKatalogsFindetDenNeuenEintrag()
+        Formulare.AR.Button8.PerformClick()
+        Formulare.K_AR.ende.PerformClick()
+        GruppeWaehlen()
+        Waehlen("Höhe über")
+        GruppeWaehlen(untergruppe2:="Sonderleistungen")
+        Klicken(Formulare.AR.TreeViewEx1)
+
+        Waehlen("Sonderleistungen")
+        Assert.Equal("1", Formulare.AR.arid.Text)
+    End Sub
+
+    <Fact>
     Public Sub OhneLesbaresExternBleibtDieEigeneStrukturAus()
         Abfrage("BELLADEX_Hochbau.mdb", "update arbeitszeit_richtwerte set extern = null where arid = 102")
         GruppeWaehlen()
