@@ -44,11 +44,16 @@ Public Class BaumTests
         Assert.True(Formulare.AR.kpdf.Enabled)
     End Sub
 
-    <Fact>
-    Public Sub OhneSeinenVorgaengerBleibtEinEintragWeg()
-        Abfrage("BELLADEX_Hochbau.mdb", "update arbeitszeit_richtwerte set lkz = 1 where arid = 111")
+    ''' <summary>Changes the catalogue and shows the group again, so that its tree is read anew.</summary>
+    Private Shared Sub KatalogAendern(ByVal sql As String)
+        Abfrage("BELLADEX_Hochbau.mdb", sql)
         GruppeWaehlen("Betonarbeiten", "Beton", "Ortbeton", "Decken")
         GruppeWaehlen()
+    End Sub
+
+    <Fact>
+    Public Sub OhneSeinenVorgaengerBleibtEinEintragWeg()
+        KatalogAendern("update arbeitszeit_richtwerte set lkz = 1 where arid = 111")
 
         Dim baum = Formulare.AR.TreeViewEx1
         Assert.Equal({"Wanddicke 11", "Wanddicke 17"}, Texte(Knoten(baum.Nodes, "Mauerwerk aus Kalksandstein")))
@@ -57,9 +62,7 @@ Public Class BaumTests
 
     <Fact>
     Public Sub EinFetterAnfangOhneEndeWirdGezeichnet()
-        Abfrage("BELLADEX_Hochbau.mdb", "update arbeitszeit_richtwerte set beschreibung = 'Steinformat <b>3DF' where arid = 141")
-        GruppeWaehlen("Betonarbeiten", "Beton", "Ortbeton", "Decken")
-        GruppeWaehlen()
+        KatalogAendern("update arbeitszeit_richtwerte set beschreibung = 'Steinformat <b>3DF' where arid = 141")
         Dim baum = Formulare.AR.TreeViewEx1
         baum.ExpandAll()
         Dim k = Knoten(baum.Nodes, "Steinformat 3DF")
