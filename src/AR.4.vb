@@ -1,4 +1,4 @@
-﻿Option Compare Text
+Option Compare Text
 Imports System.Data.OleDb
 Partial Public Class AR
     Inherits System.Windows.Forms.Form
