@@ -13,9 +13,9 @@ Partial Module baum
         Dim vtext
         Dim sizeline
         Dim zbreite
-        Dim s1 As Integer
-        Dim s2
-        Dim s3
+        Dim stelle As Integer
+        Dim anfang
+        Dim laenge
         Dim stufe_auslesen
 
         Dim objBaumneu As Object
@@ -56,14 +56,14 @@ Partial Module baum
         Dim m_fnindex
         Dim m_unindex
         Dim m_usunindex
-        Dim m_USUSUNindex
+        Dim m_ususunindex
         Dim m_usususunindex
 
         m_rfindex = 0
         m_fnindex = 0
         m_unindex = 0
         m_usunindex = 0
-        m_USUSUNindex = 0
+        m_ususunindex = 0
         m_usususunindex = 0
 
         objTreeNeu = AR.TreeViewEx2
@@ -116,7 +116,7 @@ Partial Module baum
         m_fnindex = 0
         m_unindex = 0
         m_usunindex = 0
-        m_USUSUNindex = 0
+        m_ususunindex = 0
         m_usususunindex = 0
 
 
@@ -124,31 +124,31 @@ Partial Module baum
         ' Nodes(0).
         If baum_ds.Read() = True Then
 
-            s2 = -1
-            s3 = 0
+            anfang = -1
+            laenge = 0
             text = baum_ds(6)
-            ' InStr is 1-based. s2 becomes the 0-based start of the bold part and s3 its length
-            ' once the tags are removed. Example: "ab<b>cd</b>ef" gives "<b>" at 3, so s2 = 2, and
-            ' "</b>" at 8, so s3 = 8 - 2 - 4 = 2 for "cd". Only the first tag pair is measured,
-            ' but Replace removes every tag. Without "</b>", s3 stays 0.
-            s1 = InStr(CType(text, String), "<b>", CompareMethod.Text) 'Tag <b>
-            If s1 > 0 Then
-                s2 = s1 - 1
+            ' InStr is 1-based. anfang becomes the 0-based start of the bold part and laenge its
+            ' length once the tags are removed. Example: "ab<b>cd</b>ef" gives "<b>" at 3, so
+            ' anfang = 2, and "</b>" at 8, so laenge = 8 - 2 - 4 = 2 for "cd". Only the first tag
+            ' pair is measured, but Replace removes every tag. Without "</b>", laenge stays 0.
+            stelle = InStr(CType(text, String), "<b>", CompareMethod.Text) 'Tag <b>
+            If stelle > 0 Then
+                anfang = stelle - 1
             End If
 
-            s1 = InStr(CType(baum_ds(6), String), "</b>", CompareMethod.Text) 'Tag </b>
-            If s1 > 0 Then
-                s3 = s1 - s2 - 4
+            stelle = InStr(CType(baum_ds(6), String), "</b>", CompareMethod.Text) 'Tag </b>
+            If stelle > 0 Then
+                laenge = stelle - anfang - 4
             End If
 
-            If s2 >= 0 Then
+            If anfang >= 0 Then
 
                 text = Replace(baum_ds(6), "<b>", "", , , CompareMethod.Text)
                 text = Replace(text, "</b>", "", , , CompareMethod.Text)
 
             End If
 
-            objRootTreeNodeEx = AddNodeToTreeView(m_ctlTreeViewEx.Nodes, text, s2, s3, 0)
+            objRootTreeNodeEx = AddNodeToTreeView(m_ctlTreeViewEx.Nodes, text, anfang, laenge, 0)
 
             objBaumneu = AddNodeToTreeView(objTreeNeu.Nodes, baum_ds(0), -1, 0, 0)
 
@@ -422,9 +422,9 @@ Partial Module baum
                                 GoTo weiter
                             End If
 
-                            L_index5(m_USUSUNindex, 0) = baum_ds(0) 'arid-wert
-                            L_index5(m_USUSUNindex, 1) = baum_ds(7) 'vorgänger-arid
-                            m_USUSUNindex = m_USUSUNindex + 1
+                            L_index5(m_ususunindex, 0) = baum_ds(0) 'arid-wert
+                            L_index5(m_ususunindex, 1) = baum_ds(7) 'vorgänger-arid
+                            m_ususunindex = m_ususunindex + 1
 
                             objRootTreeNodeEx = m_ctlTreeViewEx.Nodes.Item(0).Nodes.Item(i).nodes(index2).nodes(index3).nodes(index4)
 
@@ -759,19 +759,19 @@ Partial Module baum
                     vtext = baum_ds(6)
 
 
-                    s2 = -1
-                    s3 = 0
-                    s1 = InStr(CType(vtext, String), "<b>", CompareMethod.Text) 'Tag <b>
-                    If s1 > 0 Then
-                        s2 = s1 - 1
+                    anfang = -1
+                    laenge = 0
+                    stelle = InStr(CType(vtext, String), "<b>", CompareMethod.Text) 'Tag <b>
+                    If stelle > 0 Then
+                        anfang = stelle - 1
                     End If
 
-                    s1 = InStr(CType(vtext, String), "</b>", CompareMethod.Text) 'Tag </b>
-                    If s1 > 0 Then
-                        s3 = s1 - s2 - 4
+                    stelle = InStr(CType(vtext, String), "</b>", CompareMethod.Text) 'Tag </b>
+                    If stelle > 0 Then
+                        laenge = stelle - anfang - 4
                     End If
 
-                    If s2 >= 0 Then
+                    If anfang >= 0 Then
 
                         text = Replace(vtext, "<b>", "", , , CompareMethod.Text)
                         text = Replace(text, "</b>", "", , , CompareMethod.Text)
@@ -819,10 +819,10 @@ Partial Module baum
 
                         ' Deeper levels put two tabs before the customer value, while level 1 uses
                         ' one. The unit from Einheiten follows both values.
-                        AddNodeToTreeView(objRootTreeNodeEx.Nodes, vtext & such_textz1 & " " & baum_ds(15) & Chr(9) & Chr(9) & such_textz2 & " " & baum_ds(15), s2, s3, 0)
+                        AddNodeToTreeView(objRootTreeNodeEx.Nodes, vtext & such_textz1 & " " & baum_ds(15) & Chr(9) & Chr(9) & such_textz2 & " " & baum_ds(15), anfang, laenge, 0)
                     Else
 
-                        AddNodeToTreeView(objRootTreeNodeEx.Nodes, vtext & such_textz1 & " " & baum_ds(15), s2, s3, 0)
+                        AddNodeToTreeView(objRootTreeNodeEx.Nodes, vtext & such_textz1 & " " & baum_ds(15), anfang, laenge, 0)
                     End If
                     ds_mdb.Close()
 
@@ -832,23 +832,23 @@ Partial Module baum
 
                 Else
 
-                    s2 = -1
-                    s3 = 0
+                    anfang = -1
+                    laenge = 0
 
                     text = baum_ds(6)
 
 
-                    s1 = InStr(CType(text, String), "<b>", CompareMethod.Text) 'Tag <b>
-                    If s1 > 0 Then
-                        s2 = s1 - 1
+                    stelle = InStr(CType(text, String), "<b>", CompareMethod.Text) 'Tag <b>
+                    If stelle > 0 Then
+                        anfang = stelle - 1
                     End If
 
-                    s1 = InStr(CType(text, String), "</b>", CompareMethod.Text) 'Tag </b>
-                    If s1 > 0 Then
-                        s3 = s1 - s2 - 4
+                    stelle = InStr(CType(text, String), "</b>", CompareMethod.Text) 'Tag </b>
+                    If stelle > 0 Then
+                        laenge = stelle - anfang - 4
                     End If
 
-                    If s2 >= 0 Then
+                    If anfang >= 0 Then
 
                         text = Replace(text, "<b>", "", , , CompareMethod.Text)
                         text = Replace(text, "</b>", "", , , CompareMethod.Text)
@@ -885,10 +885,10 @@ Partial Module baum
 
                     If ds_mdb.Read = True Then
                         such_textz2 = Format(ds_mdb(1), "###0.00")
-                        AddNodeToTreeView(objRootTreeNodeEx.Nodes, text & such_textz1 & " " & baum_ds(15) & Chr(9) & such_textz2 & " " & baum_ds(15), s2, s3, 1)
+                        AddNodeToTreeView(objRootTreeNodeEx.Nodes, text & such_textz1 & " " & baum_ds(15) & Chr(9) & such_textz2 & " " & baum_ds(15), anfang, laenge, 1)
                     Else
 
-                        AddNodeToTreeView(objRootTreeNodeEx.Nodes, text & such_textz1 & " " & baum_ds(15), s2, s3, 1)
+                        AddNodeToTreeView(objRootTreeNodeEx.Nodes, text & such_textz1 & " " & baum_ds(15), anfang, laenge, 1)
                     End If
                     ds_mdb.Close()
 
@@ -914,7 +914,7 @@ weiter:
         m_fnindex = -1
         m_unindex = -1
         m_usunindex = -1
-        m_USUSUNindex = -1
+        m_ususunindex = -1
         m_usususunindex = -1
 
         baum_ds.Close()
