@@ -30,7 +30,7 @@ Partial Public Class AR
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ar_laden()
     End Sub
@@ -170,21 +170,16 @@ Partial Public Class AR
 
         Dim i As Object
         Dim breite As Object
-        Dim ss As DataGridViewColumn
         ' Each column gets a twelfth of the grid width, and then columns 2 and 3 are tripled and
         ' column 1 gets 1.5 times that. This needs at least four columns. At a width of 1200, the
         ' widths are 100, 150, 300, 300, and then 100 for each remaining column.
         breite = ListAuswahl.Width / 12
         For i = 0 To ListAuswahl.Columns.Count - 1
-            ss = ListAuswahl.Columns(i)
-            ss.Width = breite
+            ListAuswahl.Columns(i).Width = breite
         Next
-        ss = ListAuswahl.Columns(2)
-        ss.Width = breite * 3
-        ss = ListAuswahl.Columns(3)
-        ss.Width = breite * 3
-        ss = ListAuswahl.Columns(1)
-        ss.Width = breite * 1.5
+        ListAuswahl.Columns(2).Width = breite * 3
+        ListAuswahl.Columns(3).Width = breite * 3
+        ListAuswahl.Columns(1).Width = breite * 1.5
         'MENÜ
         Button1.Left = GroupBox1.Left + GroupBox1.Width + 10
         Button1.Top = GroupBox1.Top + 15
@@ -212,7 +207,7 @@ Partial Public Class AR
         Label9.Left = Label8.Left + 120
     End Sub
 
-    Private Sub Form1_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub AR_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         resize_form()
     End Sub
 

@@ -6,11 +6,9 @@ Partial Public Class AR
     Inherits System.Windows.Forms.Form
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim pos, tmp, einheit, wert, findstring, newstr, newstr1, tmp2, wert_kunde, typ, einheitstr, gew, beschr As Object
+        Dim langtext, tmp, einheit, wert, enr, einheitstr, gew, beschr As Object
         Dim cmd As OleDb.OleDbCommand
         Dim i As Object
-
-        cmd = New OleDbCommand(sqlstr, pro_mdb)
 
         ' Nothing is added without an item id.
         If arid.Text = "" Then Exit Sub
@@ -19,9 +17,9 @@ Partial Public Class AR
         ' one. So a later Exit Sub is reached only through the explicit checks.
         On Error Resume Next
 
-        pos = TreeViewEx1.SelectedNode.FullPath
+        langtext = TreeViewEx1.SelectedNode.FullPath
         ' Double spaces from the tree path are removed before the path is used as the description.
-        pos = Replace(pos, "  ", "", , , CompareMethod.Text)
+        langtext = Replace(langtext, "  ", "", , , CompareMethod.Text)
 
         ' An enabled übernehmen button selects the internal branch with typ 'I'. Otherwise the
         ' entry is added as external with typ 'E'.
@@ -33,15 +31,15 @@ Partial Public Class AR
             If rdr_mdb.Read = True Then
                 ' When the item is found in tmp_suche, its stored text columns replace the tree
                 ' path. Separators after text6 have no trailing space.
-                pos = rdr_mdb("text3") & " \ " & rdr_mdb("text4") & " \ " & rdr_mdb("text5") & " \ " & rdr_mdb("text6") & " \" & rdr_mdb("text7") & " \" & rdr_mdb("text8") & " \" & rdr_mdb("text9") & " \" & rdr_mdb("text10")
+                langtext = rdr_mdb("text3") & " \ " & rdr_mdb("text4") & " \ " & rdr_mdb("text5") & " \ " & rdr_mdb("text6") & " \" & rdr_mdb("text7") & " \" & rdr_mdb("text8") & " \" & rdr_mdb("text9") & " \" & rdr_mdb("text10")
 
 
             End If
             ' Removes doubled backslashes and bold tags, so the stored description has plain text
             ' only.
-            pos = Replace(pos, "\\", "\", , , CompareMethod.Text)
-            pos = Replace(pos, "<b>", "", , , CompareMethod.Text)
-            pos = Replace(pos, "</b>", "", , , CompareMethod.Text)
+            langtext = Replace(langtext, "\\", "\", , , CompareMethod.Text)
+            langtext = Replace(langtext, "<b>", "", , , CompareMethod.Text)
+            langtext = Replace(langtext, "</b>", "", , , CompareMethod.Text)
 
 
             ' Checks for a duplicate within the current project only.
@@ -109,9 +107,10 @@ weiter:
             ' The catalogue text that follows the description is cut off, so only the path before
             ' the value and unit is stored. For example, wert 12.5 with unit "Std" gives the
             ' search text "12.50 Std", using the current culture's decimal separator. If that text
-            ' is not found, i is 0 and Mid raises an error, which is skipped, so pos stays whole.
-            i = InStr(pos, Trim(Format(wert, "###0.00")) & " " & Trim(einheitstr), CompareMethod.Text)
-            pos = Mid(pos, 1, i - 1)
+            ' is not found, i is 0 and Mid raises an error, which is skipped, so langtext stays
+            ' whole.
+            i = InStr(langtext, Trim(Format(wert, "###0.00")) & " " & Trim(einheitstr), CompareMethod.Text)
+            langtext = Mid(langtext, 1, i - 1)
 
 
             sqlstr = "insert into [Projekt Arbeitszeit_Richtwerte] " & _
@@ -123,7 +122,7 @@ weiter:
             cmd.Parameters.AddWithValue("@arid", arid.Text)
             cmd.Parameters.AddWithValue("@gewerk", gewerk.Text)
             ' A trailing space is always appended to the description.
-            cmd.Parameters.AddWithValue("@beschreibung", pos & " ")
+            cmd.Parameters.AddWithValue("@beschreibung", langtext & " ")
             ' A failed insert ends here, so no existing row is taken for the new one below.
             If cmd.ExecuteNonQuery() <> 1 Then MsgBox("Dieser Eintrag kann nicht übernommen werden!", MsgBoxStyle.OkOnly) : Exit Sub
             ' The row just inserted is taken to be the highest parid in the whole table, so the
@@ -132,7 +131,7 @@ weiter:
             cmd_mdb = New OleDbCommand(sqlstr, pro_mdb)
             rdr_mdb = cmd_mdb.ExecuteReader()
             If rdr_mdb.Read = True Then
-                tmp2 = rdr_mdb("nr")
+                enr = rdr_mdb("nr")
             End If
 
             ' Unit and value are read again in the same order as above, so the customer value
@@ -157,14 +156,14 @@ weiter:
 
             sqlstr = "update [Projekt Arbeitszeit_Richtwerte] " & _
                     "set einheit = " & einheit & _
-                    " where parid = " & tmp2
+                    " where parid = " & enr
             cmd = New OleDbCommand(sqlstr, pro_mdb)
 
             cmd.ExecuteNonQuery()
 
             sqlstr = "update [Projekt Arbeitszeit_Richtwerte] " & _
             "set wert = '" & wert & "'" & _
-            " where parid = " & tmp2
+            " where parid = " & enr
             cmd = New OleDbCommand(sqlstr, pro_mdb)
 
             cmd.ExecuteNonQuery()
@@ -217,8 +216,7 @@ weiter:
 
             End While
             For i = 0 To ListAuswahl.Rows.Count - 1
-                Dim Row As DataGridViewRow = ListAuswahl.Rows(i)
-                Row.Height = 50
+                ListAuswahl.Rows(i).Height = 50
 
             Next
             lesen = 0
@@ -283,10 +281,10 @@ weiter1:
 
             End If
 
-            ' Cuts pos in the same way as the internal branch. Without a match, the error is
-            ' skipped and pos stays whole.
-            i = InStr(pos, Trim(Format(wert, "###0.00")) & " " & Trim(einheitstr), CompareMethod.Text)
-            pos = Mid(pos, 1, i - 1)
+            ' Cuts langtext in the same way as the internal branch. Without a match, the error is
+            ' skipped and langtext stays whole.
+            i = InStr(langtext, Trim(Format(wert, "###0.00")) & " " & Trim(einheitstr), CompareMethod.Text)
+            langtext = Mid(langtext, 1, i - 1)
 
             sqlstr = "insert into [Projekt Arbeitszeit_Richtwerte] " & _
             "(projektid,arid,gewerk,beschreibung,typ) " & _
@@ -296,7 +294,7 @@ weiter1:
             cmd.Parameters.AddWithValue("@projektid", eingang.projekte1.Text)
             cmd.Parameters.AddWithValue("@arid", arid.Text)
             cmd.Parameters.AddWithValue("@gewerk", gewerk.Text)
-            cmd.Parameters.AddWithValue("@beschreibung", pos & " ")
+            cmd.Parameters.AddWithValue("@beschreibung", langtext & " ")
             ' A failed insert ends here, so no existing row is taken for the new one below.
             If cmd.ExecuteNonQuery() <> 1 Then MsgBox("Dieser Eintrag kann nicht übernommen werden!", MsgBoxStyle.OkOnly) : Exit Sub
 
@@ -304,7 +302,7 @@ weiter1:
             cmd_mdb = New OleDbCommand(sqlstr, pro_mdb)
             rdr_mdb = cmd_mdb.ExecuteReader()
             If rdr_mdb.Read = True Then
-                tmp2 = rdr_mdb("nr")
+                enr = rdr_mdb("nr")
             End If
 
             sqlstr = "select * from arbeitszeit_richtwerte where arid = ? and typ = ?"
@@ -327,7 +325,7 @@ weiter1:
             End If
             sqlstr = "update [Projekt Arbeitszeit_Richtwerte] " & _
                     "set einheit = " & einheit & _
-                    " where parid = " & tmp2
+                    " where parid = " & enr
 
             cmd = New OleDbCommand(sqlstr, pro_mdb)
 
@@ -336,7 +334,7 @@ weiter1:
 
             sqlstr = "update [Projekt Arbeitszeit_Richtwerte] " & _
             "set wert = '" & wert & "'" & _
-            " where parid = " & tmp2
+            " where parid = " & enr
             cmd = New OleDbCommand(sqlstr, pro_mdb)
             cmd.ExecuteNonQuery()
 
@@ -379,8 +377,7 @@ weiter1:
 
             End While
             For i = 0 To ListAuswahl.Rows.Count - 1
-                Dim Row As DataGridViewRow = ListAuswahl.Rows(i)
-                Row.Height = 50
+                ListAuswahl.Rows(i).Height = 50
 
             Next
 

@@ -12,7 +12,7 @@ Partial Public Class AR
         ' execution goes on with the next line.
         On Error Resume Next
 
-        Dim wert
+        Dim un
         Dim besch
         Dim best_mdb As OleDbCommand
         Dim einh As Object
@@ -25,7 +25,7 @@ Partial Public Class AR
                 Exit Sub
         End Select
         With ListAuswahl.Rows.Item(end_bistr)
-            Dim soll = .Cells(4).Value
+            Dim std = .Cells(4).Value
             Dim menge = .Cells(6).Value
 
 
@@ -37,9 +37,7 @@ Partial Public Class AR
             If Not IsNumeric(menge) Then MsgBox("Der Wert ist nicht zulässig") : GoTo neu_lesen
             ' The stored soll is the standard value times the quantity. For example, 1.5 in column
             ' 4 and 4 in column 6 give 6, which is written as text.
-            Dim m_s = soll * menge
-            best_mdb = New OleDbCommand(sqlstr, pro_mdb)
-
+            Dim m_s = std * menge
             sqlstr = "update [Projekt Arbeitszeit_Richtwerte] set soll = ? where parid = ?"
 
             best_mdb = New OleDbCommand(sqlstr, pro_mdb)
@@ -79,23 +77,23 @@ neu_lesen:
                     einh = ds_mdb("einheit")
                 End If
                 ds_mdb.Close()
-                Dim gewerk1 = rdr_mdb("gewerk")
+                Dim gew = rdr_mdb("gewerk")
                 besch = rdr_mdb("beschreibung")
                 ' The description is split after its second backslash: "A\B\C" gives "A\B\" for
-                ' the text column and "C" for the value column. With fewer than two backslashes
-                ' the split point is 0, so the whole text goes to the text column and the value
-                ' column stays empty.
+                ' the text column and "C" for the column after it. With fewer than two
+                ' backslashes the split point is 0, so the whole text goes to the text column and
+                ' the column after it stays empty.
                 end_bistr = InStr(besch, "\")
                 end_bistr = InStr(end_bistr + 1, besch, "\")
 
                 besch = Mid(rdr_mdb("beschreibung"), 1, end_bistr)
 
-                wert = Mid(rdr_mdb("beschreibung"), end_bistr + 1)
+                un = Mid(rdr_mdb("beschreibung"), end_bistr + 1)
                 If besch = "" Then
-                    besch = wert
-                    wert = ""
+                    besch = un
+                    un = ""
                 End If
-                ListAuswahl.Rows.Add(rdr_mdb("parid"), gewerk1, besch, wert, rdr_mdb("wert"), einh, rdr_mdb("menge"), rdr_mdb("soll"))
+                ListAuswahl.Rows.Add(rdr_mdb("parid"), gew, besch, un, rdr_mdb("wert"), einh, rdr_mdb("menge"), rdr_mdb("soll"))
 
             Loop
             rdr_mdb.Close()
@@ -146,7 +144,7 @@ neu_lesen:
 
     Private Sub wert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles wert.Click
 
-        Dim best_mdb As OleDbCommand = New OleDbCommand(sqlstr, pro_mdb)
+        Dim best_mdb As OleDbCommand
         Dim akrw1
         ' The current index is kept so anzeige_ds can show the same entry again after the trees
         ' are rebuilt.
@@ -158,7 +156,7 @@ neu_lesen:
         ' A missing aktbereich is sent as an empty string, so typ is never null.
         kd_mdb.Parameters.AddWithValue("?", If(aktbereich, ""))
         ds_mdb = kd_mdb.ExecuteReader
-        Dim EineKlasse As String = "Bitte geben Sie Ihren Betrieblichen Wert ein!"
+        Dim EineMeldung As String = "Bitte geben Sie Ihren Betrieblichen Wert ein!"
         Dim EinTitel As String = "Betrieblichen Wert ändern"
         Dim EinDefault As String
         If ds_mdb.Read Then
@@ -169,7 +167,7 @@ neu_lesen:
             EinDefault = ""
         End If
         ds_mdb.Close()
-        Dim vari As Object = InputBox(EineKlasse, EinTitel, EinDefault)
+        Dim vari As Object = InputBox(EineMeldung, EinTitel, EinDefault)
         If vari = "" Then
             sqlstr = "select * from arbeitszeit_richtwerte_kunde where  lkz = 0  and arid = ? and  typ = ?"
             kd_mdb = New OleDbCommand(sqlstr, pro_mdb)

@@ -77,7 +77,7 @@ Public Class BRARAVO
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub MDIParent2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BRARAVO_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Cursor = Cursors.WaitCursor
 

@@ -167,7 +167,6 @@ Public Class projekt
 
     Private Sub projekt_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Dim b, i As Object
-        Dim d As System.Windows.Forms.DataGridViewColumn
 
         ' The group box fills the form minus a 150 pixel margin. The delete button sits to its
         ' right and the close button below it.
@@ -183,21 +182,17 @@ Public Class projekt
         b = ListAuswahl.Width / 12
 
         For i = 0 To ListAuswahl.Columns.Count - 1
-            d = ListAuswahl.Columns.Item(i)
-            d.Width = b
+            ListAuswahl.Columns.Item(i).Width = b
 
         Next i
 
-        d = ListAuswahl.Columns.Item(2)
-        d.Width = b * 3
+        ListAuswahl.Columns.Item(2).Width = b * 3
 
-        d = ListAuswahl.Columns.Item(3)
-        d.Width = b * 3
+        ListAuswahl.Columns.Item(3).Width = b * 3
 
         ' Column widths are assigned by index, so the order set in the designer (PARID, Gewerke,
         ' Arbeit, Column1, ...) must stay the same.
-        d = ListAuswahl.Columns.Item(1)
-        d.Width = b * 1.5
+        ListAuswahl.Columns.Item(1).Width = b * 1.5
 
         loeschen.Top = GroupBox1.Top + 15
         loeschen.Left = GroupBox1.Left + GroupBox1.Width + 15
