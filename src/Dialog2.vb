@@ -17,8 +17,6 @@ Public Class Dialog2
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
-        Dim excelzelle As Microsoft.Office.Interop.Excel.Range = Nothing
-        Dim zeile As Microsoft.Office.Interop.Excel.Range = Nothing
         Dim countDB As Object
         Dim xcmd_mdb As Object
         Dim xrdr_mdb As Object

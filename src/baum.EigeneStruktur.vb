@@ -540,7 +540,7 @@ Partial Module baum
 
                         ' When a customer record exists, its column 1 is appended after two tabs,
                         ' followed by the unit from column 17 again.
-                        AddNodeToTreeView(objRootTreeNodeEx.Nodes, text & such_textz1 & " " & baum_ds.Item(17) & Chr(9) & Chr(9) & ds_mdb.Item(1) & " " & baum_ds.Item(17), anfang, laenge, Nothing)
+                        AddNodeToTreeView(objRootTreeNodeEx.Nodes, text & such_textz1 & " " & baum_ds.Item(17) & ControlChars.Tab & ControlChars.Tab & ds_mdb.Item(1) & " " & baum_ds.Item(17), anfang, laenge, Nothing)
 
 
                     Else
@@ -587,7 +587,7 @@ Partial Module baum
                     such_textz1 = Format(baum_ds.Item(8), "###0.00")
                     If ds_mdb.Read = True Then
                         ' Level-1 rows put a single tab before the customer price.
-                        AddNodeToTreeView(objRootTreeNodeEx.Nodes, text & such_textz1 & " " & baum_ds.Item(17) & Chr(9) & ds_mdb.Item(1) & " " & baum_ds.Item(17), anfang, laenge, 1)
+                        AddNodeToTreeView(objRootTreeNodeEx.Nodes, text & such_textz1 & " " & baum_ds.Item(17) & ControlChars.Tab & ds_mdb.Item(1) & " " & baum_ds.Item(17), anfang, laenge, 1)
                     Else
                         AddNodeToTreeView(objRootTreeNodeEx.Nodes, text & such_textz1 & " " & baum_ds.Item(17), anfang, laenge, 1)
 

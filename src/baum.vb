@@ -131,12 +131,12 @@ Partial Module baum
             ' length once the tags are removed. Example: "ab<b>cd</b>ef" gives "<b>" at 3, so
             ' anfang = 2, and "</b>" at 8, so laenge = 8 - 2 - 4 = 2 for "cd". Only the first tag
             ' pair is measured, but Replace removes every tag. Without "</b>", laenge stays 0.
-            stelle = InStr(CType(text, String), "<b>", CompareMethod.Text) 'Tag <b>
+            stelle = InStr(text, "<b>", CompareMethod.Text) 'Tag <b>
             If stelle > 0 Then
                 anfang = stelle - 1
             End If
 
-            stelle = InStr(CType(baum_ds(6), String), "</b>", CompareMethod.Text) 'Tag </b>
+            stelle = InStr(baum_ds(6), "</b>", CompareMethod.Text) 'Tag </b>
             If stelle > 0 Then
                 laenge = stelle - anfang - 4
             End If
@@ -761,12 +761,12 @@ Partial Module baum
 
                     anfang = -1
                     laenge = 0
-                    stelle = InStr(CType(vtext, String), "<b>", CompareMethod.Text) 'Tag <b>
+                    stelle = InStr(vtext, "<b>", CompareMethod.Text) 'Tag <b>
                     If stelle > 0 Then
                         anfang = stelle - 1
                     End If
 
-                    stelle = InStr(CType(vtext, String), "</b>", CompareMethod.Text) 'Tag </b>
+                    stelle = InStr(vtext, "</b>", CompareMethod.Text) 'Tag </b>
                     If stelle > 0 Then
                         laenge = stelle - anfang - 4
                     End If
@@ -789,7 +789,7 @@ Partial Module baum
                     AR.TreeViewEx1.Indent = sizeline.width
                     sizeline = TextRenderer.MeasureText(vtext, AR.TreeViewEx1.Font)
 
-                    zbreite = CType(AR.TreeViewEx1.Indent, Integer) * baum_ds(3)
+                    zbreite = AR.TreeViewEx1.Indent * baum_ds(3)
                     While sizeline.width + zbreite < 750
                         vtext = vtext & " "
                         sizeline = TextRenderer.MeasureText(vtext, AR.TreeViewEx1.Font)
@@ -819,7 +819,7 @@ Partial Module baum
 
                         ' Deeper levels put two tabs before the customer value, while level 1 uses
                         ' one. The unit from Einheiten follows both values.
-                        AddNodeToTreeView(objRootTreeNodeEx.Nodes, vtext & such_textz1 & " " & baum_ds(15) & Chr(9) & Chr(9) & such_textz2 & " " & baum_ds(15), anfang, laenge, 0)
+                        AddNodeToTreeView(objRootTreeNodeEx.Nodes, vtext & such_textz1 & " " & baum_ds(15) & ControlChars.Tab & ControlChars.Tab & such_textz2 & " " & baum_ds(15), anfang, laenge, 0)
                     Else
 
                         AddNodeToTreeView(objRootTreeNodeEx.Nodes, vtext & such_textz1 & " " & baum_ds(15), anfang, laenge, 0)
@@ -838,12 +838,12 @@ Partial Module baum
                     text = baum_ds(6)
 
 
-                    stelle = InStr(CType(text, String), "<b>", CompareMethod.Text) 'Tag <b>
+                    stelle = InStr(text, "<b>", CompareMethod.Text) 'Tag <b>
                     If stelle > 0 Then
                         anfang = stelle - 1
                     End If
 
-                    stelle = InStr(CType(text, String), "</b>", CompareMethod.Text) 'Tag </b>
+                    stelle = InStr(text, "</b>", CompareMethod.Text) 'Tag </b>
                     If stelle > 0 Then
                         laenge = stelle - anfang - 4
                     End If
@@ -865,7 +865,7 @@ Partial Module baum
                     AR.TreeViewEx1.Indent = sizeline.width
                     sizeline = TextRenderer.MeasureText(text, AR.TreeViewEx1.Font)
 
-                    zbreite = CType(AR.TreeViewEx1.Indent, Integer) * baum_ds(3)
+                    zbreite = AR.TreeViewEx1.Indent * baum_ds(3)
                     While sizeline.width + zbreite < 750
                         text = text & " "
                         sizeline = TextRenderer.MeasureText(text, AR.TreeViewEx1.Font)
@@ -885,7 +885,7 @@ Partial Module baum
 
                     If ds_mdb.Read = True Then
                         such_textz2 = Format(ds_mdb(1), "###0.00")
-                        AddNodeToTreeView(objRootTreeNodeEx.Nodes, text & such_textz1 & " " & baum_ds(15) & Chr(9) & such_textz2 & " " & baum_ds(15), anfang, laenge, 1)
+                        AddNodeToTreeView(objRootTreeNodeEx.Nodes, text & such_textz1 & " " & baum_ds(15) & ControlChars.Tab & such_textz2 & " " & baum_ds(15), anfang, laenge, 1)
                     Else
 
                         AddNodeToTreeView(objRootTreeNodeEx.Nodes, text & such_textz1 & " " & baum_ds(15), anfang, laenge, 1)

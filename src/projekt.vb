@@ -474,8 +474,7 @@ neu_lesen:
         pro_mdb = New OleDb.OleDbConnection(promdb)
         pro_mdb.Open()
 
-        ' A value of 7 is the No result of a Yes/No message box.
-        If c = 7 Then
+        If c = vbNo Then
             Exit Sub
         End If
 
